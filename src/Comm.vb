@@ -1183,4 +1183,14 @@ SendErr:
         frmMain.Refresh()
     End Sub
 
+    Public Sub EnterUpgradeFirmware()
+        Throw New NotImplementedException("TODO firmware")
+    End Sub
+    Public Sub GetFirmwareFile()
+        Throw New NotImplementedException("TODO firmware")
+    End Sub
+    Public Sub UpgradeDsPIC33F()
+        Throw New NotImplementedException("TODO firmware")
+    End Sub
+
 End Module

@@ -6,6 +6,27 @@ Module TuningComm
     Const END_ALIGNMENT_DATA As Integer = &H680
     Public DefaultAlignments As Types.t_Alignments
 
+    ''' <summary>
+    ''' The tune modes, as the codes frmMain stores in NowTuning: 1 frequency, 2 digital frequency,
+    ''' 4 and 5 tone (wide, narrow), 10 to 13 voice (wide, wide with QC, narrow, narrow with QC),
+    ''' 30 and 31 two-tone deviation (wide, narrow), 20 and 21 power (low, high). The tone, voice
+    ''' and deviation codes key with modulation (*912); frequency and power key a bare carrier (*911).
+    ''' </summary>
+    Public Enum Tuning As Byte
+        ModeFreq = 1
+        ModeIDgen = 2
+        ModeCTCSSencode = 4
+        ModeCTCSSdecode = 5
+        ModeModulation = 10
+        ModeCTCSSdetectPhase = 11
+        ModeIDprogram = 12
+        ModeDTMFdecode = 13
+        ModeMURS5 = 20
+        ModeDTMFread = 21
+        ModeDTMFprogram = 30
+        ModeDTMFreceive = 31
+    End Enum
+
     Public Sub ActivateRadioTx()
         ' Tone, DTMF, ID and modulation tuning key up with *912, and every other mode with *911.
         Select Case Globals.NowTuning

@@ -37,6 +37,8 @@ Partial Friend Class frmAdvancedOpt
     ''' </summary>
     Dim SP As Short
     Dim CurrentMode As Short
+    ' The paging modes, in the order of the paging combo (0 is None).
+    Const ADV_2TONE As Short = 1, ADV_DTMF As Short = 2, ADV_SELCALL As Short = 3
 
     Dim Temp_RadioData As t_Radio
     Dim rtn As DialogResult 'used for valid data check.

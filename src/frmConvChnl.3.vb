@@ -76,11 +76,11 @@ Partial Friend Class frmConvChnl
                 ' The table entry is padded to four digits and each digit pair is stored as BCD.
                 ' For example, 1234 gives "1234", then &H12 and &H34, and 5 gives "0005", then
                 ' &H00 and &H05. Combo entry 0 means manual entry, hence the index minus 1.
-                Temp_RadioData.ChanStruct(SP, 0) = BinToBcd(CByte(Left(Format(VHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
-                Temp_RadioData.ChanStruct(SP, 1) = BinToBcd(CByte(Right(Format(VHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
+                Temp_RadioData.ChanStruct(SP, 0) = BinToBcd(CByte(Strings.Left(Format(VHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
+                Temp_RadioData.ChanStruct(SP, 1) = BinToBcd(CByte(Strings.Right(Format(VHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
             Else
-                Temp_RadioData.ChanStruct(SP, 0) = BinToBcd(CByte(Left(Format(UHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
-                Temp_RadioData.ChanStruct(SP, 1) = BinToBcd(CByte(Right(Format(UHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
+                Temp_RadioData.ChanStruct(SP, 0) = BinToBcd(CByte(Strings.Left(Format(UHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
+                Temp_RadioData.ChanStruct(SP, 1) = BinToBcd(CByte(Strings.Right(Format(UHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
             End If
 
             ' make sure tx matches rx when using table
@@ -161,11 +161,11 @@ EndError:
         If (cmbRxFrqTable.SelectedIndex <> 0) Then
             'only save frequency in radio variable if user has chosen a pre-defined table
             If VHFmodel Then
-                RadioData.ChanStruct(SP, 0) = BinToBcd(CByte(Left(Format(VHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
-                RadioData.ChanStruct(SP, 1) = BinToBcd(CByte(Right(Format(VHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
+                RadioData.ChanStruct(SP, 0) = BinToBcd(CByte(Strings.Left(Format(VHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
+                RadioData.ChanStruct(SP, 1) = BinToBcd(CByte(Strings.Right(Format(VHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
             Else
-                RadioData.ChanStruct(SP, 0) = BinToBcd(CByte(Left(Format(UHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
-                RadioData.ChanStruct(SP, 1) = BinToBcd(CByte(Right(Format(UHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
+                RadioData.ChanStruct(SP, 0) = BinToBcd(CByte(Strings.Left(Format(UHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
+                RadioData.ChanStruct(SP, 1) = BinToBcd(CByte(Strings.Right(Format(UHF_Freq_Table(cmbRxFrqTable.SelectedIndex - 1), "0000"), 2)))
             End If
 
             ' make sure tx matches rx when using table

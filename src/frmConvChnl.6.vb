@@ -1,6 +1,5 @@
 Imports TORVEVAN.Globals
 Imports TORVEVAN.Types
-Imports TORVEVAN.Types.RadioData
 
 Partial Friend Class frmConvChnl
     Inherits System.Windows.Forms.Form
@@ -122,7 +121,7 @@ Partial Friend Class frmConvChnl
             rtbRXRAN.Enabled = False
         Else
             rtbRXRAN.Enabled = True
-            rtbRXRAN.Text = CStr(NXDNPrefs.RXRAN(SP))
+            rtbRXRAN.Text = CStr(RadioData.NXDNPrefs.RXRAN(SP))
         End If
         rtbRXRAN.SelectionAlignment = HorizontalAlignment.Center
     End Sub
@@ -137,13 +136,13 @@ Partial Friend Class frmConvChnl
                 ' The stored ID plus &H8000 (32768) is what is shown. For example, a stored -32767
                 ' shows as 1. A result of 0 is raised to 1, because "0" elsewhere means no
                 ' destination.
-                rtbDestID.Text = CStr(NXDNPrefs.DestID(SP) + &H8000)
+                rtbDestID.Text = CStr(RadioData.NXDNPrefs.DestID(SP) + &H8000)
                 If rtbDestID.Text = "0" Then rtbDestID.Text = "1"
             End If
         ElseIf cmbCallType.SelectedIndex = 2 Then
             rtbDestID.Enabled = True
             If rtbDestID.Text = "" Or rtbDestID.Text = "0" Then
-                rtbDestID.Text = CStr(NXDNPrefs.DestID(SP) + &H8000)
+                rtbDestID.Text = CStr(RadioData.NXDNPrefs.DestID(SP) + &H8000)
                 If rtbDestID.Text = "0" Then rtbDestID.Text = "1"
             End If
         End If
@@ -173,7 +172,7 @@ Partial Friend Class frmConvChnl
         cmbRxFrqTable.Items.Add("none")
         rxlast = N_Table_Freqs
         For I = 1 To rxlast
-            cmbRxFrqTable.Items.Add(frmMain.dot_star_tag(FreqTable(I - 1), BWTable(I - 1), "", "")) 'get frequency and bandwidth from 0 referenced array
+            cmbRxFrqTable.Items.Add(frmMain.dot_star_tag(RadioData.FreqTable(I - 1), RadioData.BWTable(I - 1), "", "")) 'get frequency and bandwidth from 0 referenced array
         Next
         I = cmbRxFrqTable.Items.Count - 1
         Do While I > N_Table_Freqs
@@ -202,14 +201,14 @@ Partial Friend Class frmConvChnl
             pnlTX.Enabled = True
             lblTX.Enabled = True
             ' Both bytes zero means no transmit frequency is stored, so transmit mirrors receive.
-            If ChanStruct(SP, 2) = 0 And ChanStruct(SP, 3) = 0 Then
+            If RadioData.ChanStruct(SP, 2) = 0 And RadioData.ChanStruct(SP, 3) = 0 Then
                 rtbTxFreq.Text = rtbRxFreq.Text
             Else
                 ' A leading digit of 0 in the four-digit form is also treated as no stored
                 ' transmit frequency. Otherwise the two bytes form one 16-bit value, e.g. &H12 and
                 ' &H34 give 18 * 256 + 52 = 4660.
-                s = Format(BcdToBin(ChanStruct(SP, 2)), "00") & Format(BcdToBin(ChanStruct(SP, 3)), "00")
-                If CDbl(Microsoft.VisualBasic.Left(s, 1)) = 0 Then rtbTxFreq.Text = rtbRxFreq.Text Else rtbTxFreq.Text = freqToStr(ChanStruct(SP, 2) * 256 + ChanStruct(SP, 3))
+                s = Format(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") & Format(BcdToBin(RadioData.ChanStruct(SP, 3)), "00")
+                If CDbl(Microsoft.VisualBasic.Left(s, 1)) = 0 Then rtbTxFreq.Text = rtbRxFreq.Text Else rtbTxFreq.Text = freqToStr(RadioData.ChanStruct(SP, 2) * 256 + RadioData.ChanStruct(SP, 3))
             End If
 
         End If

@@ -19,7 +19,7 @@ Partial Public Class frmMain
         DBT_USERDEFINED = 65535
     End Enum
 
-    Private Sub tsmRDFToText_Click(sender As Object, e As EventArgs)
+    Private Sub tsmRDFToText_Click(sender As Object, e As EventArgs) Handles tsmRDFToText.Click
         Dim regbank As String
         Dim tmpInt, j As Short
 
@@ -82,7 +82,7 @@ Partial Public Class frmMain
         sw.Close()
     End Sub
 
-    Private Sub tsmProgHexFile_Click(sender As Object, e As EventArgs)
+    Private Sub tsmProgHexFile_Click(sender As Object, e As EventArgs) Handles tsmProgHexFile.Click
         Dim str As String = ""
         Dim maxDataVer As Single
         Dim maxCode As Byte
@@ -110,7 +110,7 @@ Partial Public Class frmMain
         ProgramAll = False
     End Sub
 
-    Private Sub tsmTestDisconnect_Click(sender As Object, e As EventArgs)
+    Private Sub tsmTestDisconnect_Click(sender As Object, e As EventArgs) Handles tsmTestDisconnect.Click
         StartThread()
     End Sub
 
@@ -138,7 +138,7 @@ Partial Public Class frmMain
 
 #Region "RichTextBox Events"
 
-    Private Sub rtb_Enter(sender As Object, e As System.EventArgs)
+    Private Sub rtb_Enter(sender As Object, e As System.EventArgs) Handles rtbNumPosns.Enter, rtbDTMFStartDly.Enter, rtbDTMFOnTime.Enter, rtbDTMFOffTime.Enter
         ' Saves the limit and text so Enter can restore MaxLength and Esc or a failed range check
         ' can restore the value.
         MyLength = sender.MaxLength
@@ -149,12 +149,12 @@ Partial Public Class frmMain
         End Select
     End Sub
 
-    Private Sub rtb_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub rtb_KeyDown(sender As Object, e As KeyEventArgs) Handles rtbNumPosns.KeyDown, rtbDTMFStartDly.KeyDown, rtbDTMFOnTime.KeyDown, rtbDTMFOffTime.KeyDown
         'necessary for the signed number extension...
         If e.KeyCode = Keys.Enter Then sender.MaxLength = sender.TextLength
     End Sub
 
-    Private Sub rtb_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtb_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles rtbNumPosns.KeyPress, rtbDTMFStartDly.KeyPress, rtbDTMFOnTime.KeyPress, rtbDTMFOffTime.KeyPress
         If sender.name = rtbNumPosns.Name Then
             Select Case e.KeyChar
                 Case ControlChars.Back
@@ -170,7 +170,7 @@ Partial Public Class frmMain
                     ' boxes save instead.
                     rtb_Leave(sender, New System.EventArgs)
                     OldValue = sender.Text
-                Case ControlChars.Esc
+                Case Chr(27)
                     sender.text = OldValue
                 Case Else
                     ' Only digits, Backspace, Enter and Esc get through, so no sign or decimal
@@ -189,7 +189,7 @@ Partial Public Class frmMain
                     sender.MaxLength = MyLength
                     cmdSave_Click(_cmdSave_7, New System.EventArgs)
                     OldValue = sender.Text
-                Case ControlChars.Esc
+                Case Chr(27)
                     sender.text = OldValue
                 Case Else
                     If Not Char.IsDigit(e.KeyChar) Then e.Handled = True
@@ -198,7 +198,7 @@ Partial Public Class frmMain
         sender.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
-    Private Sub rtb_Leave(sender As Object, e As System.EventArgs)
+    Private Sub rtb_Leave(sender As Object, e As System.EventArgs) Handles rtbNumPosns.Leave, rtbDTMFStartDly.Leave, rtbDTMFOnTime.Leave, rtbDTMFOffTime.Leave
         ' Skipped while loading so filling the boxes does not trigger validation.
         If Not loading Then
             If MyLength <> 0 Then sender.MaxLength = MyLength
@@ -228,8 +228,9 @@ Partial Public Class frmMain
 
 #End Region
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Dim ActiveCntl As Control
+        If mradioTerminal.Checked Then SerialPort1_DataReceived(sender, Nothing)
         ActiveCntl = ActiveControl
         Dim svName As String
         Try
@@ -242,7 +243,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     'Need to remove tabs from Customer ID.  Doesn't do well in the radio.
-    Private Sub rtbCustID_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub rtbCustID_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCustID.TextChanged
         Dim junk As String
         If InStr(sender.text, Chr(9)) > 0 Then
             junk = Replace(sender.text, Chr(9), "")

@@ -9,7 +9,7 @@ Partial Public Class frmMain
     ''' Handles the edit menu items, picking the action by the sender's Name. Only
     ''' "tmsFrequency_Table" and "tmsTuneRadio" do anything here.
     ''' </summary>
-    Public Sub mEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tmsFrequency_Table.Click, tmsTuneRadio.Click
         Dim ModelName As String = ""
         Dim FreqVersion As Single
         Dim RadioType As Byte
@@ -142,7 +142,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Handles the radio menu items, picking the action by the sender's Name.
     ''' </summary>
-    Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mradioProgram.Click, AutoRead.Click, mradioTerminal.Click
         Dim PrgmPro As Boolean
         Dim ModelName As String = ""
         Dim FreqVersion As Single
@@ -260,7 +260,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Reads the radio type and either reads the radio here or hands it to the sibling programmer.
     ''' </summary>
-    Private Sub mradioRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mradioRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mradioRead.Click
 
         Dim RADIO_TYPE As Short
         If Not PingRadio() Then
@@ -348,7 +348,7 @@ Partial Public Class frmMain
     ''' The radio must answer a model query before the firmware upgrade starts. ModelProperties is
     ''' called between the query and the upgrade.
     ''' </summary>
-    Private Sub tsmNXDN_Firmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmNXDN_Firmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmNXDN_Firmware.Click
         Dim MapId As Integer
         If Not ListenForModel(0, ModelName, 0, MapId) Then
             Beep()
@@ -366,7 +366,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub tsmradioFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmradioFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmradioFirmware.Click
         Dim MapId As Integer
         ' Firmware cannot go over the audio jack link, so ConnType 2 is refused before any radio
         ' traffic.

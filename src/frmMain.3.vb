@@ -148,7 +148,7 @@ Partial Public Class frmMain
         Return LoadPowerDataRet
     End Function
 
-    Private Sub cmdSelect_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdSelect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdFreq.Click, cmdTone.Click, cmdDev.Click, cmdDTMF.Click, cmdPower.Click
         ' Every panel is disabled first, so at most one panel is enabled after the switch.
         pnlFreq.Enabled = False
         pnlTone.Enabled = False
@@ -235,7 +235,7 @@ Partial Public Class frmMain
         rtbFreq.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
-    Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdExit.Click
         ' Cancel runs first, so any value being tuned is put back and the selector is enabled
         ' again before the radio gets "*00".
         Call cmdCancel_Click(sender, e)
@@ -251,7 +251,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub cmdTune_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdTune_Click(ByVal sender As Object, ByVal e As EventArgs) Handles _cmdTune_1.Click, _cmdTune_3.Click, _cmdTune_4.Click, _cmdTune_5.Click, _cmdTune_7.Click
         ' The panel selector and reset stay locked until cmdSave_Click or cmdCancel_Click enables
         ' them again.
         flpSelect.Enabled = False
@@ -273,7 +273,7 @@ Partial Public Class frmMain
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
-    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles _cmdSave_1.Click, _cmdSave_3.Click, _cmdSave_4.Click, _cmdSave_5.Click, _cmdSave_7.Click
 
         ' The transmitter is deactivated before any data is committed or programmed, for every
         ' panel.
@@ -362,7 +362,7 @@ Partial Public Class frmMain
     ''' This is Public and is also called by cmdExit_Click with the exit button as sender. The
     ''' transmitter is deactivated only while the status label reads "Connected".
     ''' </summary>
-    Public Sub cmdCancel_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub cmdCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCancel_1.Click, cmdCancel_3.Click, cmdCancel_4.Click, cmdCancel_5.Click, cmdCancel_7.Click
         If lblComStatus.Text = "Connected" Then
             Call DeactivateRadioTx()
         End If

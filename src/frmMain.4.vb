@@ -3,7 +3,7 @@ Imports TORVEVAN.MotorolaCommand
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub hsbAdjust_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub hsbAdjust_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles _hsbAdjust_1.Scroll, _hsbAdjust_3.Scroll, _hsbAdjust_4.Scroll, _hsbAdjust_5.Scroll, _hsbAdjust_7.Scroll
         ' Static initialises once per form instance, not on every call.
         Static SendFirst As Byte = 0
         ' If the active frame or option matches no case, TxMsg stays an empty string, and that

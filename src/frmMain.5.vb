@@ -284,7 +284,7 @@ Partial Public Class frmMain
     End Function
 
     Private Sub cmdReset_Click(ByVal sender As Object, _
-                    ByVal e As System.EventArgs)
+                    ByVal e As System.EventArgs) Handles cmdReset.Click
 
         Dim resp As Integer
 

@@ -134,9 +134,9 @@ Partial Public Class frmMain
         ToolTip1.SetToolTip(Me.cmdDelete, sToolTip)
 
     End Sub
-    Private Sub rtbTerminal_PreviewKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs)
+    Private Sub rtbTerminal_PreviewKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles rtbTerminal.PreviewKeyDown
     End Sub
-    Private Sub rtbTerminal_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbTerminal_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTerminal.KeyPress
         'Local Declarations 
         Dim excp As Exception
 
@@ -351,13 +351,13 @@ Partial Public Class frmMain
             End If
         End If
     End Sub
-    Private Sub tsmSelcall_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmSelcall_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmSelcall_Table.Click
         frmIDFreqTable.ShowDialog()
         Activate()
     End Sub
 
 
-    Private Sub OpenFileSaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenFileSaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFileSaveAsToolStripMenuItem.Click
 
         ' Cleared first so that a user cancel inside RecallRadioData does not show a read error.
         MyCancel = False
@@ -391,7 +391,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub dgvChannel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dgvChannel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvChannel.MouseUp
 
         ' The Scan and WX rows cannot be deleted, so the button is disabled for them.
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then
@@ -403,7 +403,7 @@ Partial Public Class frmMain
             cmdDelete.Enabled = True
         End If
     End Sub
-    Private Sub dgvChannel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dgvChannel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvChannel.KeyDown
 
         Dim i As Integer
 
@@ -467,7 +467,7 @@ Partial Public Class frmMain
             End If
         End If
     End Sub
-    Private Sub dgvChannel_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvChannel_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvChannel.DoubleClick
         Dim i As Integer
         ' This uses the same header-to-Index mapping as the Enter key.
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then
@@ -504,18 +504,18 @@ Partial Public Class frmMain
 
 
     End Sub
-    Private Sub tsmRadioPersonality_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmRadioPersonality_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmRadioPersonality.Click
         frmPersonality.ShowDialog()
         LoadChannelData()
         frmPersonality.Dispose()
     End Sub
-    Private Sub tsmRadioID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmRadioID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmRadioID.Click
         frmReadOnlyHidden.ShowDialog()
         LoadChannelData()
         frmReadOnlyHidden.Dispose()
     End Sub
 
-    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Dim i As Short
 
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then

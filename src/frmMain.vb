@@ -257,4 +257,142 @@ Partial Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Sets up the data, asks how the radio is connected and shows the first model's defaults.
+    ''' </summary>
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        RadioData.Initialize()
+        ReDim DestRadio.Future(12), DestRadio.Buf(1023), SourceRadio2.Future(12), SourceRadio2.Buf(1023)
+        LoadRadioList()
+        LoadToolTips()
+        AddHandler mfilePageSetup.Click, AddressOf Page_Setup
+        AddHandler mfilePrintPreview.Click, AddressOf Print_Preview
+        AddHandler mfilePrint.Click, AddressOf mfile_Print
+        ' Terminal mode reads what the radio sends on this UI-thread timer.
+        Timer1 = New System.Windows.Forms.Timer(components) With {.Interval = 100, .Enabled = True}
+        frmStartUp.ShowDialog()
+        ' Mono leaves this window disabled when the chooser disposes itself inside ShowDialog.
+        Enabled = True
+        cmbType.SelectedIndex = 0
+        If ConnType = 1 Then
+            StartThread()
+        Else
+            EnableMenus("")
+        End If
+    End Sub
+
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If Thread IsNot Nothing AndAlso Thread.IsAlive Then Thread.Abort()
+        If SerialPort1.IsOpen Then SerialPort1.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A model chosen by the user loads that model's default data.
+    ''' </summary>
+    Private Sub cmbType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbType.SelectedIndexChanged
+        Dim DD_Index As Short = cmbType.SelectedIndex
+        If Reading Or DD_Index < 0 Then Exit Sub
+        If Not SearchByDD_Index(DD_Index) Then Exit Sub
+        ModelName = RTrim(RadioList(SearchResult).Name)
+        fwrev = RadioList(SearchResult).fwrev
+        RadioType = RadioList(SearchResult).RadioType
+        ModelProperties()
+        If Not Init_Channels() Then
+            MsgBox("Error reading data file...", MsgBoxStyle.Critical, "File System Error")
+            Reading = True
+            cmbType.SelectedIndex = cmbTypeLastIndex
+            Reading = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' (Re)starts the background search for the radio's USB serial port.
+    ''' </summary>
+    Public Sub StartThread()
+        If Thread IsNot Nothing AndAlso Thread.IsAlive Then Thread.Abort()
+        DisableMenusNoComm()
+        USBComPort = 0
+        Thread = New System.Threading.Thread(AddressOf SearchForRadio) With {.IsBackground = True}
+        Thread.Start()
+    End Sub
+
+    Private Sub SearchForRadio()
+        Do Until FindPorts3()
+            System.Threading.Thread.Sleep(500)
+        Loop
+        USBComPort = CurrComPort
+        Invoke(New MethodInvoker(AddressOf EnableMenus_wComm))
+    End Sub
+
+    ''' <summary>
+    ''' Reads the model, password and memory of the connected radio into the window.
+    ''' </summary>
+    Public Sub ReadRadio()
+        msgtext = ""
+        If Not ListenForModel(RadioType, ModelName, fwrev, MemMapId) Then
+            If msgtext <> "" Then MsgBox(msgtext, MsgBoxStyle.Critical, msgtitle) Else MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
+            Exit Sub
+        End If
+        If ModelName = "Unrecognized" Then
+            MsgBox("Radio Model is not recognized!  Update Programmer!", MsgBoxStyle.Critical, "New Model!")
+            Exit Sub
+        End If
+        ModelProperties()
+        If Not CheckPassword() Then Exit Sub
+        If Not readCurrRadioData() Then
+            MsgBox("Error reading data from the radio...", MsgBoxStyle.Critical, "Radio Read Error")
+            Exit Sub
+        End If
+        WaitForModel = False
+        LoadMainFormData()
+        EnableMenus("mradioRead")
+    End Sub
+
+    Private Sub mfileOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mfileOpen.Click
+        MyCancel = False
+        If Not RecallRadioData() Then
+            If Not MyCancel Then MsgBox("Error reading data file...", MsgBoxStyle.Critical, "File System Error")
+            Reading = False
+            MyCancel = False
+            Exit Sub
+        End If
+        LoadMainFormData()
+        EnableMenus("mfileOpen")
+    End Sub
+
+    Private Sub mfileSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mfileSave.Click
+        MyCancel = False
+        If Not CommitMainFormData() Then
+            MsgBox("Error saving form data...", MsgBoxStyle.OkCancel, "Form System Error")
+        ElseIf RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId) Then
+            If Not saveRadioData() And Not MyCancel Then MsgBox("Error saving data file...", MsgBoxStyle.Critical, "File System Error")
+        End If
+        MyCancel = False
+    End Sub
+
+    Private Sub mfileQuit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mfileQuit.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the help file beside the program; a failure is named in a message.
+    ''' </summary>
+    Public Sub menuHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuHelp.Click
+        Dim Result As Integer, Why As String
+        Result = ShellExecute(GetDesktopWindow(), "open", System.IO.Path.Combine(Application.StartupPath, "TORVEVAN.htm"), vbNullString, Application.StartupPath, SW_SHOWNORMAL)
+        If Result > 32 Then Exit Sub
+        Select Case Result
+            Case SE_ERR_FNF : Why = "The help file was not found."
+            Case SE_ERR_PNF : Why = "The help file's folder was not found."
+            Case SE_ERR_ACCESSDENIED : Why = "Access to the help file was denied."
+            Case SE_ERR_NOASSOC, SE_ERR_ASSOCINCOMPLETE : Why = "No program is set to open the help file."
+            Case SE_ERR_SHARE : Why = "The help file is in use."
+            Case SE_ERR_DDETIMEOUT, SE_ERR_DDEFAIL, SE_ERR_DDEBUSY : Why = "The program for the help file did not answer."
+            Case SE_ERR_DLLNOTFOUND : Why = "A library needed to open the help file was not found."
+            Case ERROR_BAD_FORMAT : Why = "The help file's program is not valid."
+            Case Else : Why = "Out of memory or resources."
+        End Select
+        MsgBox("Unable to open Help. " & Why, MsgBoxStyle.Critical, "Help Error")
+    End Sub
+
 End Class

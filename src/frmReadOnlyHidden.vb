@@ -26,7 +26,7 @@ L0:
         lblMaxFreq.Text = "Maximum Frequency:  " & freqToStr(RadioData.ReadOnlys.RADFRQH) & " MHz"
         lblMinFreq.Text = "Minimum Frequency:  " & freqToStr(RadioData.ReadOnlys.RADFRQL) & " MHz"
         ' The year is kept as two digits. For example, an EEDOMYR of 7 shows as 2007.
-        lblEEDOM.Text = "Date of Manufacture:  20" & Right("0" & RadioData.ReadOnlys.EEDOMYR, 2) & _
+        lblEEDOM.Text = "Date of Manufacture:  20" & Strings.Right("0" & RadioData.ReadOnlys.EEDOMYR, 2) & _
                         " week " & RadioData.ReadOnlys.EEDOMWK
         lblAlignFreq.Text = "Alignment Frequency:  " & freqToStr(RadioData.ReadOnlys.ALGNFREQ) & " MHz"
         lblSERIALN.Text = "Case Serial Number:  " & RadioData.ReadOnlys.SERIALN
@@ -34,9 +34,9 @@ L0:
         If CAN Or CAN_GMRS Then
             ' Characters 1–2 and 3–8 of FCC_ID are joined here with no hyphen. The FCC form below
             ' puts a hyphen between them.
-            lblFCCID.Text = "IC ID:  1084A-RIT" & Left(RadioData.ReadOnlys.FCC_ID, 2) & Mid(RadioData.ReadOnlys.FCC_ID, 3, 6)
+            lblFCCID.Text = "IC ID:  1084A-RIT" & Strings.Left(RadioData.ReadOnlys.FCC_ID, 2) & Mid(RadioData.ReadOnlys.FCC_ID, 3, 6)
         Else
-            lblFCCID.Text = "FCC ID:  AIERIT" & Left(RadioData.ReadOnlys.FCC_ID, 2) & "-" & _
+            lblFCCID.Text = "FCC ID:  AIERIT" & Strings.Left(RadioData.ReadOnlys.FCC_ID, 2) & "-" & _
                              Mid(RadioData.ReadOnlys.FCC_ID, 3, 6)
         End If
 
