@@ -70,7 +70,8 @@ Public Module AppDriver
                     Dim Act As Action(Of Form) = Answers(i).Value
                     Answers.RemoveAt(i)
                     Seen.Add(f.Text)
-                    Act(f)
+                    ' Posted, so that a window the answer opens can itself be answered.
+                    f.BeginInvoke(Act, f)
                     Return
                 End If
             Next
@@ -120,6 +121,9 @@ Public Module AppDriver
 
     ''' <summary>A field the program keeps private, such as a control of a form.</summary>
     Public Function Field(ByVal Target As Object, ByVal Name As String) As Object
+        ' A WithEvents field is a property over a field named with a leading underscore.
+        Dim P As PropertyInfo = Target.GetType().GetProperty(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        If P IsNot Nothing Then Return P.GetValue(Target)
         Return Target.GetType().GetField(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Target)
     End Function
 
