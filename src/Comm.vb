@@ -1074,9 +1074,8 @@ SendErr:
         Do
             cc = frmMain.SerialPort1.BytesToRead
             ReDim RSPBuff(cc)
-            Call frmMain.SerialPort1.Read(RSPBuff, 0, cc)
-            Echo = Chr(RSPBuff(0))
-            For ii = 1 To cc
+            If cc > 0 Then Call frmMain.SerialPort1.Read(RSPBuff, 0, cc)
+            For ii = 0 To cc - 1
                 Echo = Echo + Chr(RSPBuff(ii))
             Next
             ct = DateAndTime.Timer
@@ -1183,14 +1182,204 @@ SendErr:
         frmMain.Refresh()
     End Sub
 
-    Public Sub EnterUpgradeFirmware()
-        Throw New NotImplementedException("TODO firmware")
-    End Sub
+    ' The firmware file GetFirmwareFile read: its S-record lines as they are sent, and its bytes
+    ' by address (&HFF where the file gives none) from FwLow to FwTop - 1, to check the radio's copy.
+    Private FwRecords As New Collections.Generic.List(Of String)
+    Private FwImage(65535) As Byte, FwLow As Integer, FwTop As Integer
+
+    ''' <summary>
+    ''' Asks for the firmware file (S-records) and flashes it into the radio. Cancel changes nothing.
+    ''' </summary>
     Public Sub GetFirmwareFile()
-        Throw New NotImplementedException("TODO firmware")
+        If ReadFirmwareFile() Then EnterUpgradeFirmware()
     End Sub
+
+    Private Function ReadFirmwareFile() As Boolean
+        open_FW_FileDialog.Filter = "Firmware Files (*.s19;*.srec;*.mot)|*.s19;*.srec;*.mot|All Files (*.*)|*.*"
+        If open_FW_FileDialog.ShowDialog() <> DialogResult.OK Then Return False
+        Return ReadSRecordFile(open_FW_FileDialog.FileName, False)
+    End Function
+
+    ''' <summary>
+    ''' Flashes the firmware file read into the radio (*96, one S-record line at a time, each
+    ''' acknowledged with "1"; the end record leaves flash mode), then reads it back (*97) and
+    ''' compares. From PingRadio (InBoot) it asks for the file first.
+    ''' </summary>
+    Public Sub EnterUpgradeFirmware()
+        Dim ii As Integer, faddr As Integer, fbuf(32) As Byte, Good As Boolean
+        If InBoot AndAlso Not ReadFirmwareFile() Then Exit Sub
+        UpdateStatusBarText("Upgrading Firmware", "Sending Firmware to Radio...")
+        Call SetStatusBar()
+        Call SendCommandToRadio(cmd_Write_Flash, 3, Echo, 6)
+        Good = (Mid(Echo, 3, 1) = "1")
+        Do While Good And ii < FwRecords.Count
+            Call SendCharFlash(FwRecords(ii) & vbCr, 1, 2, Echo3, "1")
+            Good = (InStr(Echo3, "1") > 0)
+            ii += 1
+            frmMain.ProgressBar1.Value = ii * 100 \ FwRecords.Count
+        Loop
+        If Good Then
+            UpdateStatusBarText("", "Checking Firmware in Radio...")
+            Call SetStatusBar()
+            Call SendCommandToRadio(cmd_Read_Flash, 2, Echo, 6)
+            faddr = FwLow
+            Do While Good And faddr < FwTop
+                Call rblock(faddr, fbuf)
+                For ii = 0 To 31
+                    If faddr + ii < FwTop AndAlso fbuf(ii) <> FwImage(faddr + ii) Then Good = False
+                Next
+                faddr += 32
+                frmMain.ProgressBar1.Value = Math.Min(100, (faddr - FwLow) * 100 \ (FwTop - FwLow))
+            Loop
+            Call SendCommandToRadio("*00", 0, Echo, 6)
+        End If
+        ResetStatusBar()
+        If Good Then
+            MsgBox("Firmware Upgrade Complete.", vbOKOnly, "Firmware Upgrade")
+        Else
+            Beep()
+            MsgBox("Firmware Upgrade Failed! Please cycle the power on the radio and try again.", vbOKOnly + vbCritical, "Firmware Upgrade Error!")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Flashes the NXDN board's dsPIC33F through its bootloader (in flash mode, *96): the file's
+    ''' instructions go out in rows of 64 (Command_Write_PM), are read back (Command_Read_PM) and
+    ''' compared, and Command_Reset leaves flash mode.
+    ''' </summary>
     Public Sub UpgradeDsPIC33F()
-        Throw New NotImplementedException("TODO firmware")
+        Dim row As Integer, ii As Integer, jj As Integer, Frame As String, Good As Boolean
+        open_HEXFileDialog.Filter = "NXDN Firmware Files (*.s19;*.srec;*.mot)|*.s19;*.srec;*.mot|All Files (*.*)|*.*"
+        If open_HEXFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If Not ReadSRecordFile(open_HEXFileDialog.FileName, True) Then Exit Sub
+        UpdateStatusBarText("Upgrading NXDN Firmware", "Sending Firmware to NXDN Board...")
+        Call SetStatusBar()
+        Call SendCommandToRadio(cmd_Write_Flash, 3, Echo, 6)
+        Good = (Mid(Echo, 3, 1) = "1")
+        If Good Then
+            Call SendChar(Chr(Command_Read_ID), 3, 1, Echo)
+            Good = (Mid(Echo, 3, 1) = Chr(Command_Ack))
+        End If
+        For pass As Integer = 1 To 2
+            If pass = 2 Then UpdateStatusBarText("", "Checking Firmware in NXDN Board...")
+            row = 0
+            Do While Good And row <= EndofSRecord \ 64
+                ' program memory address row * 128 (2 per instruction), low byte first
+                Frame = Chr(If(pass = 1, Command_Write_PM, Command_Read_PM)) & Chr((row * 128) And &HFF) & Chr((row \ 2) And &HFF) & Chr(row \ 512)
+                If pass = 1 Then
+                    For ii = 0 To 63
+                        For jj = 0 To 2
+                            Frame = Frame & Chr(NXDN_Srec_image(row * 64 + ii, jj))
+                        Next
+                    Next
+                    Call SendCharFlash(Frame, 1, 2, Echo3, Chr(Command_Ack))
+                    Good = (InStr(Echo3, Chr(Command_Ack)) > 0)
+                Else
+                    Call SendChar(Frame, 193, 2, Echo)
+                    Good = (Len(Echo) = 193)
+                    For ii = 0 To 191
+                        If Good AndAlso Asc(Mid(Echo, ii + 1, 1)) <> NXDN_Srec_image(row * 64 + ii \ 3, ii Mod 3) Then Good = False
+                    Next
+                End If
+                row += 1
+                frmMain.ProgressBar1.Value = Math.Min(100, row * 6400 \ (EndofSRecord + 64))
+            Loop
+        Next
+        If Good Then
+            Call SendCharFlash(Chr(Command_Reset), 1, 1, Echo3, Chr(Command_Ack))
+            Good = (InStr(Echo3, Chr(Command_Ack)) > 0)
+        End If
+        ResetStatusBar()
+        If Good Then
+            MsgBox("NXDN Firmware Upgrade Complete.", vbOKOnly, "NXDN Firmware Upgrade")
+        Else
+            Beep()
+            MsgBox("NXDN Firmware Upgrade Failed! Please cycle the power on the radio and try again.", vbOKOnly + vbCritical, "NXDN Firmware Upgrade Error!")
+        End If
     End Sub
+
+    ''' <summary>
+    ''' Reads an S-record file, checking every record (hex digits, byte count, checksum) up to its
+    ''' end record (S7, S8 or S9). For the radio (NXDN False) it keeps the lines to send and the
+    ''' bytes by address (below 65536); for the NXDN board it fills NXDN_Srec_image (index = byte
+    ''' address \ 4, the 4th byte the phantom byte) and EndofSRecord. A bad file is refused with a
+    ''' message and False.
+    ''' </summary>
+    Private Function ReadSRecordFile(ByVal FileName As String, ByVal NXDN As Boolean) As Boolean
+        Dim Lines() As String, Line As String, Bytes() As Byte, AddrLen As Integer, Addr As Integer
+        Dim Sum As Integer, ii As Integer, n As Integer
+        Lines = IO.File.ReadAllLines(FileName)
+        FwRecords.Clear()
+        FwLow = 65536
+        FwTop = 0
+        For ii = 0 To 65535
+            FwImage(ii) = &HFF
+        Next
+        If NXDN Then
+            For ii = 0 To UBound(NXDN_Srec_image)
+                For n = 0 To 3
+                    NXDN_Srec_image(ii, n) = &HFF
+                Next
+            Next
+            EndofSRecord = -1
+        End If
+        For n = 0 To UBound(Lines)
+            Line = Trim(Lines(n))
+            If Line = "" Then Continue For
+            Select Case Mid(Line, 2, 1)
+                Case "0", "1", "5", "9" : AddrLen = 2
+                Case "2", "8" : AddrLen = 3
+                Case "3", "7" : AddrLen = 4
+                Case Else : AddrLen = 0
+            End Select
+            Try
+                If Left(Line, 1) <> "S" Or Len(Line) Mod 2 <> 0 Or Len(Line) < 4 Or AddrLen = 0 Then Throw New FormatException()
+                ReDim Bytes(Len(Line) \ 2 - 2)
+                Sum = 0
+                For ii = 0 To UBound(Bytes)
+                    Bytes(ii) = Convert.ToByte(Mid(Line, ii * 2 + 3, 2), 16)
+                    Sum += Bytes(ii)
+                Next
+                If Bytes(0) <> UBound(Bytes) Or UBound(Bytes) < AddrLen + 1 Or (Sum And &HFF) <> &HFF Then Throw New FormatException()
+            Catch ex As Exception
+                Return BadSRecord(FileName, "line " & (n + 1) & " is not a good S-record.")
+            End Try
+            Addr = 0
+            For ii = 1 To AddrLen
+                Addr = Addr * 256 + Bytes(ii)
+            Next
+            Select Case Mid(Line, 2, 1)
+                Case "1", "2", "3"
+                    For ii = AddrLen + 1 To UBound(Bytes) - 1
+                        If NXDN Then
+                            ' every index is sent in a row of 64: the image's last index is in none
+                            If Addr \ 4 >= UBound(NXDN_Srec_image) Then Return BadSRecord(FileName, "line " & (n + 1) & " is beyond the NXDN board's memory.")
+                            NXDN_Srec_image(Addr \ 4, Addr Mod 4) = Bytes(ii)
+                            EndofSRecord = Math.Max(EndofSRecord, Addr \ 4)
+                        Else
+                            If Addr > 65535 Then Return BadSRecord(FileName, "line " & (n + 1) & " is beyond the radio's memory.")
+                            FwImage(Addr) = Bytes(ii)
+                            FwLow = Math.Min(FwLow, Addr)
+                            FwTop = Math.Max(FwTop, Addr + 1)
+                        End If
+                        Addr += 1
+                    Next
+                Case "5"
+                    Continue For
+                Case "7", "8", "9"
+                    FwRecords.Add(Line)
+                    Return True
+            End Select
+            FwRecords.Add(Line)
+        Next
+        Return BadSRecord(FileName, "it has no end record.")
+    End Function
+
+    Private Function BadSRecord(ByVal FileName As String, ByVal Why As String) As Boolean
+        Beep()
+        MsgBox("The firmware file " & IO.Path.GetFileName(FileName) & " is refused: " & Why _
+                & vbCrLf & "Nothing was sent to the radio.", vbOKOnly + vbCritical, "Bad Firmware File!")
+        Return False
+    End Function
 
 End Module
