@@ -113,52 +113,6 @@ Public Module AppDriver
         Answers.Clear()
     End Sub
 
-    ''' <summary>The memory image file of the radio StartRadio plugged in; its firmware is RadioImage &amp; ".fw".</summary>
-    Public RadioImage As String
-    Private RadioProcess, SocatProcess As Diagnostics.Process
-
-    ''' <summary>
-    ''' Plugs the stand-in radio (stubs/radio's radio.exe, or the one TORVEVAN_RADIO names) into
-    ''' COMn of the working folder, where the program opens its port: socat makes the pty pair and
-    ''' the radio answers on its other end with Settings (key=value; port=7 unless given), keeping its
-    ''' memory in a new image file, RadioImage. When TORVEVAN_DEVICES is unset it is set to a folder
-    ''' of this test run, so the radio plugs in for this process only.
-    ''' </summary>
-    Public Sub StartRadio(ByVal ParamArray Settings() As String)
-        Dim Port As String = "7", Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "torvevan-test-" & Diagnostics.Process.GetCurrentProcess().Id)
-        For Each S As String In Settings
-            If S.StartsWith("port=") Then Port = S.Substring(5)
-        Next
-        IO.Directory.CreateDirectory(Folder)
-        If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("TORVEVAN_DEVICES")) Then Environment.SetEnvironmentVariable("TORVEVAN_DEVICES", IO.Path.Combine(Folder, "devices"))
-        Dim Plugged As String = IO.Path.Combine(Environment.GetEnvironmentVariable("TORVEVAN_DEVICES"), "radio-COM" & Port)
-        Dim RadioEnd As String = IO.Path.Combine(Folder, "radio" & Port)
-        RadioImage = IO.Path.Combine(Folder, "radio" & Port & ".img")
-        For Each F As String In {RadioImage, RadioImage & ".fw", RadioImage & ".nxdn", Plugged}
-            IO.File.Delete(F)
-        Next
-        SocatProcess = Diagnostics.Process.Start("socat", "pty,raw,echo=0,link=" & IO.Path.Combine(Environment.CurrentDirectory, "COM" & Port) & " pty,raw,echo=0,link=" & RadioEnd)
-        If Not WaitFor(Function() IO.File.Exists(RadioEnd)) Then Throw New InvalidOperationException("socat made no pty pair")
-        Dim Exe As String = Environment.GetEnvironmentVariable("TORVEVAN_RADIO")
-        If String.IsNullOrEmpty(Exe) Then Exe = IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, "../../../../stubs/bin/radio/radio.exe"))
-        RadioProcess = Diagnostics.Process.Start("mono", """" & Exe & """ " & RadioEnd & " " & RadioImage & " port=" & Port & " " & String.Join(" ", Settings))
-        If Not WaitFor(Function() IO.File.Exists(Plugged)) Then Throw New InvalidOperationException("the radio did not start: " & Exe)
-    End Sub
-
-    ''' <summary>Unplugs the radio StartRadio plugged in (it unregisters on SIGTERM) and ends its socat.</summary>
-    Public Sub StopRadio()
-        If RadioProcess IsNot Nothing Then
-            Diagnostics.Process.Start("kill", CStr(RadioProcess.Id)).WaitForExit()
-            If Not RadioProcess.WaitForExit(5000) Then RadioProcess.Kill()
-            RadioProcess = Nothing
-        End If
-        If SocatProcess IsNot Nothing Then
-            SocatProcess.Kill()
-            SocatProcess.WaitForExit(5000)
-            SocatProcess = Nothing
-        End If
-    End Sub
-
     ''' <summary>Calls a member the program keeps private (a handler the user reaches by a control).</summary>
     Public Function Invoke(ByVal Target As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
         Dim M As MethodInfo = Target.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)

@@ -48,19 +48,9 @@ Public Class FirmwareTests
         Return Image.ToArray()
     End Function
 
-    ''' <summary>Starts the program as the USB search leaves it when it has found the radio on COM7.</summary>
-    Private Shared Sub ConnectUsb()
-        StartProgram()
-        Globals.ConnType = 1
-        Globals.USBComPort = 7
-        Globals.CurrComPort = 7
-        Main.EnableMenus_wComm()
-    End Sub
-
     <Test>
     Public Sub UpgradeFirmwareFlashesTheFileIntoTheRadio()
-        StartRadio()
-        ConnectUsb()
+        StartWithRadio()
         AnswerFile(open_FW_FileDialog, "Open", FirmwareFile("good.s19", Good), "Open")
         AnswerButton("Firmware Upgrade", "OK")
         Main.tsmradioFirmware.PerformClick()
@@ -70,9 +60,8 @@ Public Class FirmwareTests
 
     <Test>
     Public Sub FileWithABadChecksumIsRefusedAndTheRadioKeepsItsFirmware()
-        StartRadio()
+        StartWithRadio()
         File.WriteAllBytes(RadioImage & ".fw", {1, 2, 3})
-        ConnectUsb()
         Dim Bad = CType(Good.Clone(), String())
         Bad(2) = Bad(2).Substring(0, Bad(2).Length - 1) & If(Bad(2).EndsWith("0"), "1", "0")
         AnswerFile(open_FW_FileDialog, "Open", FirmwareFile("bad.s19", Bad), "Open")
@@ -92,8 +81,7 @@ Public Class FirmwareTests
 
     <Test>
     Public Sub CorruptRadioIsOfferedTheReflashOnReadAndIsRepaired()
-        StartRadio("corrupt=true")
-        ConnectUsb()
+        StartWithRadio("corrupt=true")
         AnswerButton("Bad Firmware!", "Yes")
         AnswerFile(open_FW_FileDialog, "Open", FirmwareFile("good.s19", Good), "Open")
         AnswerButton("Firmware Upgrade", "OK")
@@ -105,8 +93,7 @@ Public Class FirmwareTests
 
     <Test>
     Public Sub NxdnUpgradeFlashesTheBoardsProgramMemory()
-        StartRadio()
-        ConnectUsb()
+        StartWithRadio()
         ' byte address 0: instructions 0 and 1; byte address &H200: instruction 128 (row 2)
         AnswerFile(open_HEXFileDialog, "Open", FirmwareFile("nxdn.s19", SRec("2", 0, 3, &H11, &H22, &H33, 0, &H44, &H55, &H66, 0), SRec("2", &H200, 3, &HAA, &HBB, &HCC, 0), SRec("8", 0, 3)), "Open")
         AnswerButton("NXDN Firmware Upgrade", "OK")
