@@ -40,23 +40,28 @@ Module NewPrint
     ''' </summary>
     Public Sub Print_Preview(ByVal sender As Object, ByVal e As EventArgs)
         ' Print the document Preview - Bring up user screen to use, if necessary
-        'Load Pbox with the current information
-        Load_PBox()
-
+        ' Mono's preview lays its pages out through the document's PrintController, keeping one
+        ' it finds and leaving its own there: the preview starts without one, and printing gets
+        ' its own back after.
+        Dim Controller As PrintController = PrintDocument1.PrintController
         'Print the File
         Try
+            'Load Pbox with the current information
+            Load_PBox()
             With PrintPreviewDialog1
                 .Document = PrintDocument1
                 .Height = 900
                 .Width = 1100
                 .PrintPreviewControl.Zoom = 1
             End With
+            PrintDocument1.PrintController = Nothing
             PrintPreviewDialog1.ShowDialog()
         Catch ex As Exception
             ' The preview dialog needs a printer to lay out pages, so any failure there is
             ' reported instead of stopping the program.
             MsgBox("An error occurred while trying to load the document for Print Preview. Make sure you currently have access to a printer. A printer must be connected and accessible for Print Preview to work.", , frmMain.Text)
         End Try
+        PrintDocument1.PrintController = Controller
     End Sub
 
     ''' <summary>
@@ -64,13 +69,18 @@ Module NewPrint
     ''' </summary>
     Public Sub mfile_Print(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Print the document
-        'Load Pbox with the current information
-        Load_PBox()
-        'Print the File
-        PrintDialog1.Document = PrintDocument1
-        If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            PrintDocument1.Print()
-        End If
+        Try
+            'Load Pbox with the current information
+            Load_PBox()
+            'Print the File
+            PrintDialog1.Document = PrintDocument1
+            If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                PrintDocument1.Print()
+            End If
+        Catch ex As Exception
+            ' Without a printer even the page size cannot be read: told as Print Preview tells it.
+            MsgBox("An error occurred while trying to print the document. Make sure you currently have access to a printer. A printer must be connected and accessible for Print to work.", , frmMain.Text)
+        End Try
     End Sub
 
     ''' <summary>
@@ -389,6 +399,14 @@ Module NewPrint
         ' LineLimit keeps partial lines off the page, so nChars covers only whole lines and no
         ' line is split or lost between pages.
         Dim textFormat As New StringFormat(StringFormatFlags.LineLimit)
+
+        ' Mono prints (not previews) through libgdiplus and Pango, which draw text in PostScript
+        ' points whatever the page unit, with fonts sized for 96 dpi: there, points scaled by 0.72
+        ' make one unit a hundredth of an inch again and the font close to its size.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
 
         ' MeasureString reports in nChars how many characters of the remaining text fit on this
         ' page; g is the running offset into PBox.Text, and Mid is 1-based, hence g + 1.
