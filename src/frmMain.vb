@@ -235,8 +235,8 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Declare marshals String arguments as ANSI by default, which is the form the ShellExecuteA
-    ''' entry point expects. Pass vbNullString rather than an empty string where the API expects no
-    ''' value.
+    ''' entry point expects. Declare also copies each String back after the call, which fails on
+    ''' vbNullString under Mono: pass an empty string where the API expects no value.
     ''' </summary>
     Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpszOp As String, ByVal lpszFile As String, ByVal lpszParams As String, ByVal lpszDir As String, ByVal FsShowCmd As Integer) As Integer
     ''' <summary>
@@ -379,7 +379,7 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub menuHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuHelp.Click
         Dim Result As Integer, Why As String
-        Result = ShellExecute(GetDesktopWindow(), "open", System.IO.Path.Combine(Application.StartupPath, "TORVEVAN.htm"), vbNullString, Application.StartupPath, SW_SHOWNORMAL)
+        Result = ShellExecute(GetDesktopWindow(), "open", System.IO.Path.Combine(Application.StartupPath, "TORVEVAN.htm"), "", Application.StartupPath, SW_SHOWNORMAL)
         If Result > 32 Then Exit Sub
         Select Case Result
             Case SE_ERR_FNF : Why = "The help file was not found."
