@@ -285,7 +285,8 @@ Partial Public Class frmMain
         End If
     End Function
     ''' <summary>
-    ''' Shortcuts are checked in order, and the first match exits.
+    ''' Shortcuts are checked in order, and the first match exits. With a modifier held, the key is
+    ''' read from KeyCode: Mono's KeyValue keeps the modifier bits.
     ''' </summary>
     Private Sub frmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyValue = Keys.F1 Then
@@ -293,19 +294,19 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If e.Alt = True And e.KeyValue = Keys.F4 Then
+        If e.Alt = True And e.KeyCode = Keys.F4 Then
             Me.Close()
             Exit Sub
         End If
 
         ' While the Edit menu is disabled, this also swallows Ctrl+Shift+Tab, because that
         ' combination also has Control and Tab.
-        If e.Control = True And e.KeyValue = Keys.Tab And _menuEdit_0.Enabled = False Then
+        If e.Control = True And e.KeyCode = Keys.Tab And _menuEdit_0.Enabled = False Then
             Exit Sub
         End If
 
         ' Toggles terminal mode through the menu handler, but only while the tune panel is hidden.
-        If e.Control = True And e.Shift = True And e.KeyValue = Keys.Tab Then
+        If e.Control = True And e.Shift = True And e.KeyCode = Keys.Tab Then
             If pnlTune.Visible = False Then
                 mRadio_Click(mradioTerminal, New System.EventArgs())
                 Exit Sub
@@ -321,14 +322,14 @@ Partial Public Class frmMain
         End If
 
         ' Ctrl+U and Ctrl+T work only when the status label reads exactly "Connected".
-        If lblComStatus.Text = "Connected" And e.Control = True And e.KeyValue = Keys.U Then
+        If lblComStatus.Text = "Connected" And e.Control = True And e.KeyCode = Keys.U Then
             ' Repaints the form before the handler runs.
             Me.Refresh()
             tsmradioFirmware_Click(sender, New System.EventArgs())
             Exit Sub
         End If
 
-        If lblComStatus.Text = "Connected" And e.Control = True And e.KeyValue = Keys.T Then
+        If lblComStatus.Text = "Connected" And e.Control = True And e.KeyCode = Keys.T Then
             Me.Refresh()
             mEdit_Click(tmsTuneRadio, New System.EventArgs())
         End If
