@@ -99,6 +99,33 @@ Public Class RadioTests
     End Sub
 
     <Test>
+    Public Sub ProgramHexFileWritesAnEditedDumpIntoTheRadio()
+        StartWithRadio()
+        Dim Dump As String = IO.Path.Combine(RadioDir, "dump.txt")
+        AnswerFile(openFileDialog1, "Open", IO.Path.Combine(Application.StartupPath, "PBS-147M_default.rdf"), "Open")
+        Main.tsmRDFToText.PerformClick()
+        Dim Lines As String() = IO.File.ReadAllLines("mydebug.txt")
+        Lines(9) = "0090    ABCDEF01  00000000  00000000  00000000"
+        IO.File.WriteAllLines(Dump, Lines)
+        AnswerFile(open_HEXFileDialog, "Open", Dump, "Open")
+        AnswerButton("Radio Programming", "OK")
+        Main.tsmProgHexFile.PerformClick()
+        Dim Memory As Byte() = RadioMemory()
+        Assert.That(Memory(&H90), [Is].EqualTo(&HAB))
+        Assert.That(Memory(&H93), [Is].EqualTo(&H1))
+        Assert.That(Memory(6), [Is].EqualTo(5))
+
+        Dim Before As Byte() = RadioMemory()
+        Lines(3) = "0030    0000X000  00000000  00000000  00000000"
+        IO.File.WriteAllLines(Dump, Lines)
+        AnswerFile(open_HEXFileDialog, "Open", Dump, "Open")
+        AnswerButton("File System Error", "OK")
+        Main.tsmProgHexFile.PerformClick()
+        Assert.That(Seen, Has.Member("File System Error"))
+        Assert.That(RadioMemory(), [Is].EqualTo(Before))
+    End Sub
+
+    <Test>
     Public Sub TerminalModeSendsKeysAndShowsTheRadiosEcho()
         StartWithRadio()
         Main.mradioTerminal.PerformClick()
