@@ -24,12 +24,22 @@ Public Class FileTests
     End Sub
 
     <Test>
-    Public Sub ChoosingAModelShowsItsDefaultChannels()
-        Main.cmbType.SelectedIndex = 4
-        Assert.That(ModelName, [Is].EqualTo("R-147M"))
-        Assert.That(Main.dgvChannel.Rows(2).Cells(1).Value, [Is].EqualTo("19 MURS"))
+    Public Sub ChoosingEachModelShowsItsDefaultChannels()
+        For i As Integer = 4 To 0 Step -1
+            Main.cmbType.SelectedIndex = i
+            Assert.That(ModelName, [Is].EqualTo(RTrim(RadioList(i).Name)))
+            Assert.That(Main.dgvChannel.Rows(2).Cells(1).Value, [Is].EqualTo("19 MURS"), ModelName)
+        Next
         ' R-147M, an R series radio, has neither the Scan row nor the WX row.
+        Main.cmbType.SelectedIndex = 4
         Assert.That(Main.dgvChannel.RowCount, [Is].EqualTo(10))
+    End Sub
+
+    <Test>
+    Public Sub QuitClosesTheProgram()
+        Dim Window As frmMain = Main
+        Window.mfileQuit.PerformClick()
+        Assert.That(Window.IsDisposed)
     End Sub
 
     <Test>

@@ -28,7 +28,7 @@ Public Class RadioTests
                            m(6) = 7                                        ' seven channels on
                            m(32 + 6 * 10 + 1) = &H20                       ' channel 7: table 20
                            Text.Encoding.ASCII.GetBytes("Gate house").CopyTo(m, 152)
-                           m(1000) = &H9C                                  ' a byte the 1252 code page has no character for
+                           m(1000) = &H81                                  ' a byte the 1252 code page has no character for
                        End Sub)
         StartWithRadio()
         ReadRadio()
@@ -36,7 +36,7 @@ Public Class RadioTests
         Assert.That(Field(Main, "rtbNumPosns").Text, [Is].EqualTo("7"))
         Assert.That(Main.dgvChannel.Rows(6).Cells(1).Value, [Is].EqualTo("20 MURS"))
         Assert.That(Main.dgvChannel.Rows(6).Cells(0).Value, [Is].EqualTo("On"))
-        Assert.That(inbuf(1000), [Is].EqualTo(&H9C))
+        Assert.That(inbuf(1000), [Is].EqualTo(&H81))
         Assert.That(inbuf(187), [Is].EqualTo(&HFF))
         Assert.That(Main.tmsTuneRadio.Enabled And Main._menuEdit_0.Enabled And Main.mradioProgram.Enabled)
     End Sub
