@@ -204,8 +204,10 @@ Public Class PrintHelpTests
     End Function
 
     Private Function Run(ByVal Program As String, ByVal Args As String) As String
-        Dim Info As New Diagnostics.ProcessStartInfo(Program, Args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim Info As New Diagnostics.ProcessStartInfo(Program, Args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Using P As Diagnostics.Process = Diagnostics.Process.Start(Info)
+            ' A PDF still being written makes pdftotext complain; only its text counts.
+            P.StandardError.ReadToEndAsync()
             Dim Output As String = P.StandardOutput.ReadToEnd()
             P.WaitForExit()
             Return Output
