@@ -56,6 +56,14 @@ Public Module RadioDriver
         RadioDir = Nothing
     End Sub
 
+    ''' <summary>Types Password into the next password dialog and clicks OK.</summary>
+    Public Sub AnswerPassword(ByVal Password As String)
+        Answer("Radio Password", Sub(f)
+                                     CType(f, diaPassword).txtPassword.Text = Password
+                                     ClickButton(f, "OK")
+                                 End Sub)
+    End Sub
+
     ''' <summary>The radio's memory image as it is now.</summary>
     Public Function RadioMemory() As Byte()
         Return File.ReadAllBytes(RadioImage)

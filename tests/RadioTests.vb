@@ -46,18 +46,12 @@ Public Class RadioTests
         PrepareRadio()
         MakeRadioImage(Sub(m) Text.Encoding.ASCII.GetBytes("Gate house").CopyTo(m, 152))
         StartWithRadio("password=4321")
-        Answer("Radio Password", Sub(f)
-                                     CType(f, diaPassword).txtPassword.Text = "1234"
-                                     ClickButton(f, "OK")
-                                 End Sub)
+        AnswerPassword("1234")
         AnswerButton("Wrong Password!", "OK")
         ReadRadio()
         Assert.That(Main.txtCustID.Text, [Is].EqualTo(""))
 
-        Answer("Radio Password", Sub(f)
-                                     CType(f, diaPassword).txtPassword.Text = "4321"
-                                     ClickButton(f, "OK")
-                                 End Sub)
+        AnswerPassword("4321")
         ReadRadio()
         Assert.That(Main.txtCustID.Text, [Is].EqualTo("Gate house"))
         Assert.That(Seen, [Is].EqualTo({"ALLARIA Connect Selection", "Radio Password", "Wrong Password!", "Radio Password"}))

@@ -85,10 +85,7 @@ Public Class TuneTests
     <Test>
     Public Sub CtrlTAsksARadioWithAPasswordForItFirst()
         StartWithRadio("password=4321")
-        Answer("Radio Password", Sub(f)
-                                     CType(f, diaPassword).txtPassword.Text = "1111"
-                                     ClickButton(f, "OK")
-                                 End Sub)
+        AnswerPassword("1111")
         AnswerButton("Wrong Password!", "OK")
         Invoke(Main, "frmMain_KeyDown", Main, New KeyEventArgs(Keys.Control Or Keys.T))
         Assert.That(Seen, Has.Member("Radio Password"))
