@@ -97,6 +97,7 @@ Partial Public Class frmMain
             End If
             Reading = False
             MyCancel = False
+            ProgramAll = False
             Exit Sub
         End If
 

@@ -117,6 +117,8 @@ Public Class RadioTests
         Main.tsmProgHexFile.PerformClick()
         Assert.That(Seen, Has.Member("File System Error"))
         Assert.That(RadioMemory(), [Is].EqualTo(Before))
+        ' Else the next Program Radio would write this image, skipped areas and all.
+        Assert.That(ProgramAll, [Is].False)
     End Sub
 
     <Test>

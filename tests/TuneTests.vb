@@ -84,7 +84,7 @@ Public Class TuneTests
 
     <Test>
     Public Sub CtrlTAsksARadioWithAPasswordForItFirst()
-        StartWithRadio("password=4321")
+        StartWithRadio("password=8642")
         AnswerPassword("1111")
         AnswerButton("Wrong Password!", "OK")
         Invoke(Main, "frmMain_KeyDown", Main, New KeyEventArgs(Keys.Control Or Keys.T))
