@@ -208,6 +208,40 @@ Module Types
             ReDim NXDNPrefs.DigitalSecondary(10)
             ReDim NXDNPrefs.DestID(10)
         End Sub
+
+        ''' <summary>
+        ''' A copy with arrays of its own, for a form to edit: assigning the Structure copies only
+        ''' the array references, so edits of such a copy land in the original.
+        ''' </summary>
+        Public Function Copy() As t_Radio
+            Dim C As t_Radio = Me
+            C.FreqTable = FreqTable.Clone()
+            C.BWTable = BWTable.Clone()
+            C.TwoToneTable = TwoToneTable.Clone()
+            C.IDCodeTable.IDCODE = IDCodeTable.IDCODE.Clone()
+            C.IDCodeTable.IDCodeData = IDCodeTable.IDCodeData.Clone()
+            C.IDCodeTableDef.IDCODE = IDCodeTableDef.IDCODE.Clone()
+            C.IDCodeTableDef.IDCodeData = IDCodeTableDef.IDCodeData.Clone()
+            C.ChanStruct = ChanStruct.Clone()
+            C.DecodeInfo = DecodeInfo.Clone()
+            C.EncodeInfo = EncodeInfo.Clone()
+            For ii As Integer = 0 To 10
+                C.DecodeInfo(ii).DTMFSellDecodeData = DecodeInfo(ii).DTMFSellDecodeData.Clone()
+                C.DecodeInfo(ii).DTMF_All_Data = DecodeInfo(ii).DTMF_All_Data.Clone()
+                C.DecodeInfo(ii).DTMF_Group_Data = DecodeInfo(ii).DTMF_Group_Data.Clone()
+                C.EncodeInfo(ii).DTMFSellData = EncodeInfo(ii).DTMFSellData.Clone()
+            Next
+            C.ScanInfo.List = ScanInfo.List.Clone()
+            C.NXDNPrefs.CallType = NXDNPrefs.CallType.Clone()
+            C.NXDNPrefs.SQType = NXDNPrefs.SQType.Clone()
+            C.NXDNPrefs.RXRAN = NXDNPrefs.RXRAN.Clone()
+            C.NXDNPrefs.TXRAN = NXDNPrefs.TXRAN.Clone()
+            C.NXDNPrefs.RXGroupVoice = NXDNPrefs.RXGroupVoice.Clone()
+            C.NXDNPrefs.DigitalPrimary = NXDNPrefs.DigitalPrimary.Clone()
+            C.NXDNPrefs.DigitalSecondary = NXDNPrefs.DigitalSecondary.Clone()
+            C.NXDNPrefs.DestID = NXDNPrefs.DestID.Clone()
+            Return C
+        End Function
         '''''''''''''''''''''''''''''''''''''''''''''''
     End Structure
 

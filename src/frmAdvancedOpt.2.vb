@@ -30,8 +30,7 @@ Partial Friend Class frmAdvancedOpt
         End If
 
         If frmConvChnl.Encode = True Then
-            ' Mode numbers shift with R_Series. Otherwise 3 is Selcall, 2 is DTMF and 1 is
-            ' two-tone. For R_Series, 2 is Selcall, 1 is DTMF, and there is no two-tone encode.
+            ' 3 is Selcall, 2 is DTMF and 1 is two-tone. R_Series has no two-tone encode.
             If R_Series = False Then
                 If CurrentMode = 3 Then
 
@@ -131,7 +130,7 @@ Partial Friend Class frmAdvancedOpt
             Else ' R_Series = True
                 ' R_Series Selcall uses hex2num for its digits, the same as Selcall mode 3 on
                 ' other radios.
-                If CurrentMode = 2 Then
+                If CurrentMode = ADV_SELCALL Then
                     If rtbEncodeUnitCode.Text = "" Then
                         msgtext = "Selcall Unit code must be entered. "
                         msgtitle = "Selcall Form Error"
@@ -154,7 +153,7 @@ Partial Friend Class frmAdvancedOpt
                         Next
                     End If
 
-                ElseIf CurrentMode = 1 Then
+                ElseIf CurrentMode = ADV_DTMF Then
                     ' R_Series DTMF follows the same rules as DTMF mode 2 on other radios.
                     If rtbEncodeUnitCode.Focused = True Then rtb_Leave(rtbEncodeUnitCode, New EventArgs)
                     If rtbEncodeUnitCode.Text = "" Then

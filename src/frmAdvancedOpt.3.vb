@@ -353,6 +353,9 @@ PQC_DataError:
         ' it.
         If frmConvChnl.Encode Then
             CurrentMode = frmConvChnl.EncodeMode
+            ' The R series encode list has no 2-Tone entry, so its DTMF and Selcall sit one
+            ' index lower than their modes.
+            If R_Series And CurrentMode <> 0 Then CurrentMode = CurrentMode + 1
         Else
             CurrentMode = frmConvChnl.DecodeMode
         End If
@@ -370,7 +373,8 @@ PQC_DataError:
     End Sub
 
     Private Sub LoadToolTips()
-        Temp_RadioData = RadioData
+        ' A copy with its own arrays, so that Abort leaves RadioData as it was.
+        Temp_RadioData = RadioData.Copy()
         frmConvChnl.Encode = frmConvChnl.Encode
 
 

@@ -74,7 +74,7 @@ Partial Friend Class frmAdvancedOpt
         If TempTest Then
             ' Durations are held in 1/32 steps: assigning to an Integer rounds, so 0.1 becomes 3
             ' and shows as 0.09.
-            NewValue = sender.Text * 32
+            NewValue = Val(sender.Text) * 32
             sender.Text = CStr(Math.Round(NewValue / 32, 2))
 
             ' Only fields with a Tag are range-checked. A value that passes becomes the new

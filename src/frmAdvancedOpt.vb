@@ -217,7 +217,7 @@ Partial Friend Class frmAdvancedOpt
             Exit Sub
         End If
         ' Reached on success, Abort and Ignore alike, so the form closes in all three cases.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

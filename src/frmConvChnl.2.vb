@@ -17,6 +17,8 @@ Partial Friend Class frmConvChnl
     Public Sub EditConvChnlData(ByRef WhichSystem As Short, ByRef Default_Renamed As Boolean)
         frmMain.pnlStatus.Visible = False
         SP = WhichSystem - 1
+        ' CheckConvData writes into this copy, so a failed check leaves RadioData as it was.
+        Temp_RadioData = RadioData.Copy()
         Me.Text = "Channel " & chanselect.ToString
         lblModel.Text = "Model:  " & ModelDescription
         lblCustID.Text = "Customer ID:  " & RadioData.UserPrefs.EECust

@@ -364,11 +364,11 @@ Partial Friend Class frmConvChnl
         If CheckConvData() = False Then
             Result = MsgBox(msgtext & " Press ""OK"" to return to editing, or ""Cancel"" to exit discarding any changes.", MsgBoxStyle.OkCancel, msgtitle)
             If Result = MsgBoxResult.Cancel Then
-                Me.Dispose()
+                Me.Close()
             End If
         Else
             CommitConvData()
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
 

@@ -48,7 +48,7 @@ Partial Friend Class frmIDFreqTable
             Temp_RadioData.IDCodeTable.IDDuration = CInt(Math.Round(Val(rtbToneDuration.Text) / 1000 * 32)) ''  100 MS/ 1000 * 32 = 3
         End If
         
-		Me.Dispose()
+		Me.Close()
 	End Sub
 
     Private Sub cmdReset_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReset.Click
@@ -191,7 +191,7 @@ Partial Friend Class frmIDFreqTable
 
 	
 	Private Sub frmIDFreqTable_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' A close by Alt+F4 or the title bar writes the working copy back to Types.RadioData.
+        ' Closing by OK, Alt+F4 or the title bar writes the working copy back to Types.RadioData.
         Types.RadioData = Temp_RadioData
         Me.Dispose()
     End Sub
@@ -252,7 +252,7 @@ Partial Friend Class frmIDFreqTable
                 If Narr_3125_Model Then
                 Else
                     ''Convert to samples and add a "special sauce factor" for incoming sample - whatever that means...)
-                    Newsize = CInt(Int((sender.text / 32) * 1000))
+                    Newsize = CInt(Int((Val(sender.text) / 32) * 1000))
                     ' Same quantising as the lead delay: 100 stays 100, while 101 becomes 100.992.
                     sender.text = CStr(Newsize / 1000 * 32)
                 End If
@@ -282,7 +282,7 @@ Partial Friend Class frmIDFreqTable
                 If MyLength <> 0 Then sender.MaxLength = MyLength
 
                 ''Convert to samples and add a "special sauce factor" for incoming sample - whatever that means...)
-                Newsize = CInt(Int((sender.text / 32) * 1000))
+                Newsize = CInt(Int((Val(sender.text) / 32) * 1000))
                 ' The round trip through 1/32 s steps keeps three decimals of the step count: 500
                 ' stays 500, while 501 becomes 500.992.
                 sender.text = CStr(Newsize / 1000 * 32)
@@ -307,7 +307,7 @@ Partial Friend Class frmIDFreqTable
 
 
                 ' The round trip through tenths normalises the text, so 0450 becomes 450.
-                NewSizeSingle = CSng(sender.text) * 10
+                NewSizeSingle = Val(sender.text) * 10
                 sender.text = CStr(NewSizeSingle / 10)
 
                 'Has parameters, then apply constraints

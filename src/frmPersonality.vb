@@ -488,7 +488,7 @@ Commit_Error:
                     TempValDur = 128
                 Else
                     ' For example, 2.53 gives 40.48, which rounds to 40 and is shown as 2.5.
-                    TempValDur = CByte(CSng(sender.Text) * 16)
+                    TempValDur = CByte(Val(sender.Text) * 16)
                 End If
                 ' This snaps the typed value to what the radio can store, so the box shows exactly
                 ' what will be committed.

@@ -61,7 +61,7 @@ L0:
     Private Sub cmdDone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDone.Click
         If Not CommitROHData() Then MsgBox("Error saving form data...", MsgBoxStyle.Critical, "Form System Error")
         ' The form closes even when saving failed.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmReadOnlyHidden_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
