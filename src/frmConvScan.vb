@@ -163,62 +163,62 @@ Friend Class frmConvScan
             ' Column 9-10 holds the one-based channel number; "None" yields Val("") = 0.
             ' Subtracting 1 gives the zero-based channel index.
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_0.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_1.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_1.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_2.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_2.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_3.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_3.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_4.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_4.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_5.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_5.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_6.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_6.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_7.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_7.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_8.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_8.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		If _cmbScanChnl_9.SelectedIndex Then
             RadioData.ScanInfo.List(j) = Val(Mid(_cmbScanChnl_9.Text, 9, 2)) - 1
-            j = j + 1
             If RadioData.ChanStruct(RadioData.ScanInfo.List(j), 1) Then i = i + 1
+            j = j + 1
 		End If
 
 		' ListLen is the count of packed entries, from 0 to 10.
@@ -351,7 +351,7 @@ ErrorHandler:
                 Case 6
                     _cmbScanChnl_6.SelectedIndex = 0
                 Case 7
-                    _cmbScanChnl_6.SelectedIndex = 0
+                    _cmbScanChnl_7.SelectedIndex = 0
                 Case 8
                     _cmbScanChnl_8.SelectedIndex = 0
                 Case 9
