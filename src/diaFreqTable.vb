@@ -24,7 +24,7 @@ Public Class diaFreqTable
         Dim I As Integer
         lstFreqs.Items.Clear()
         For I = 0 To N_Table_Freqs - 1
-            lstFreqs.Items.Add(Format(I + 1, "00") & frmMain.dot_star_tag(RadioData.FreqTable(I), RadioData.BWTable(I), "", ""))
+            lstFreqs.Items.Add(frmMain.dot_star_tag(RadioData.FreqTable(I), RadioData.BWTable(I), "", ""))
         Next
     End Sub
 

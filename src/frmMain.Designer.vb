@@ -707,6 +707,7 @@ Partial Class frmMain
         Me.Decode.Name = "Decode"
         Me.Decode.ReadOnly = True
         Me.Decode.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Decode.Width = 100
         '
         'TXFreqData
         '
@@ -739,6 +740,7 @@ Partial Class frmMain
         Me.Encode.Name = "Encode"
         Me.Encode.ReadOnly = True
         Me.Encode.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.Encode.Width = 100
         '
         'txtCustID
         '
