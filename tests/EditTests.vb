@@ -23,19 +23,19 @@ Public Class EditTests
     End Sub
 
     ''' <summary>
-    ''' Answers a window from its own message loop, so that the windows it opens are answered too. A
-    ''' failure there closes the window and fails the test.
+    ''' Answers a window like AppDriver.Answer (posted, so the windows it opens are answered too);
+    ''' a failure there closes the window and fails the test.
     ''' </summary>
     Private Sub Later(ByVal Title As String, ByVal Act As Action(Of Form))
-        Answer(Title, Sub(f) f.BeginInvoke(New Action(Sub()
-                                                           Try
-                                                               Act(f)
-                                                           Catch ex As Exception
-                                                               If Failed Is Nothing Then Failed = ex
-                                                               f.Enabled = True
-                                                               f.Close()
-                                                           End Try
-                                                       End Sub)))
+        Answer(Title, Sub(f)
+                          Try
+                              Act(f)
+                          Catch ex As Exception
+                              If Failed Is Nothing Then Failed = ex
+                              f.Enabled = True
+                              f.Close()
+                          End Try
+                      End Sub)
     End Sub
 
     ''' <summary>Types Text into Box: focus enters, the text is typed, focus leaves.</summary>
