@@ -29,7 +29,7 @@ Public Class diaFreqTable
     End Sub
 
     Private Sub diaFreqTable_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyValue = Keys.F1 Then frmMain.menuHelp.PerformClick()
+        If e.KeyValue = Keys.F1 Then frmMain.menuHelp_Click(Nothing, New System.EventArgs())
     End Sub
 
 End Class

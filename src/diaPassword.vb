@@ -20,6 +20,7 @@ Public Class diaPassword
         Controls.AddRange(New Control() {txtPassword, cmdOK, cmdCancel})
         AcceptButton = cmdOK
         CancelButton = cmdCancel
+        KeyPreview = True
         PWPPassed = False
     End Sub
 
@@ -35,7 +36,7 @@ Public Class diaPassword
     End Sub
 
     Private Sub diaPassword_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyValue = Keys.F1 Then frmMain.menuHelp.PerformClick()
+        If e.KeyValue = Keys.F1 Then frmMain.menuHelp_Click(Nothing, New System.EventArgs())
     End Sub
 
 End Class

@@ -489,8 +489,8 @@ PQC_DataError:
 
         ' F1 is sent to the main form's Help menu, not handled here.
         If e.KeyValue = System.Windows.Forms.Keys.F1 Then
-            frmMain.menuHelp.PerformClick()
-        ElseIf e.Alt And e.KeyValue = System.Windows.Forms.Keys.F4 Then ' Alt-F4
+            frmMain.menuHelp_Click(Nothing, New System.EventArgs())
+        ElseIf e.Alt And e.KeyCode = System.Windows.Forms.Keys.F4 Then ' Alt-F4
 
             Me.Close()
 

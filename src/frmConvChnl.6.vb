@@ -107,8 +107,8 @@ Partial Friend Class frmConvChnl
 
     Private Sub frmConvChnl_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyValue = Keys.F1 Then
-            frmMain.menuHelp.PerformClick()                             'show the help file for F1 
-        ElseIf e.Alt = True And e.KeyValue = Keys.F4 Then
+            frmMain.menuHelp_Click(Nothing, New System.EventArgs())     'show the help file for F1 
+        ElseIf e.Alt = True And e.KeyCode = Keys.F4 Then
             Me.Close()                                                  'if alt+F4 then close window
         End If
     End Sub

@@ -182,8 +182,8 @@ Partial Friend Class frmIDFreqTable
 	Private Sub frmIDFreqTable_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyPreview is set, so F1 and Alt+F4 work while a text box has focus.
         If e.KeyValue = Keys.F1 Then
-            frmMain.menuHelp.PerformClick()
-        ElseIf e.Alt And e.KeyValue = Keys.F4 Then
+            frmMain.menuHelp_Click(Nothing, New System.EventArgs())
+        ElseIf e.Alt And e.KeyCode = Keys.F4 Then
             Me.Close()
         End If
 

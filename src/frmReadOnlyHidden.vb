@@ -114,8 +114,8 @@ L0:
 
     Private Sub frmReadOnlyHidden_KeyDown(ByVal Sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyValue = Windows.Forms.Keys.F1 Then
-            frmMain.menuHelp.PerformClick()
-        ElseIf e.Alt And e.KeyValue = Windows.Forms.Keys.F4 Then
+            frmMain.menuHelp_Click(Nothing, New System.EventArgs())
+        ElseIf e.Alt And e.KeyCode = Windows.Forms.Keys.F4 Then
             Me.Close()
         End If
     End Sub

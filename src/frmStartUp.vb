@@ -45,7 +45,7 @@ Public Class frmStartUp
     Private Sub frmConnectSelect_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyValue = Keys.F1 Then
-            frmMain.menuHelp.PerformClick()
+            frmMain.menuHelp_Click(Nothing, New System.EventArgs())
         End If
     End Sub
 

@@ -237,6 +237,30 @@ Public Class EditTests
         Assert.That(RadioData.UserPrefs.ProgVol, [Is].EqualTo(5))
     End Sub
 
+    ''' <summary>Every model's default scan delays and personality times are inside the windows' ranges.</summary>
+    <Test>
+    Public Sub EachModelsDefaultsPassTheScanAndPersonalityChecks()
+        StartProgram()
+        Dim ClickThrough As Action(Of Form) = Sub(f)
+                                                  For Each Box As Control In AllControls(f).Where(Function(c) TypeOf c Is RichTextBox AndAlso c.Enabled AndAlso CStr(c.Tag) Like "*|*|")
+                                                      Box.Focus()
+                                                  Next
+                                                  ClickOK(f)
+                                              End Sub
+        For Model As Integer = 0 To Main.cmbType.Items.Count - 1
+            Main.cmbType.SelectedIndex = Model
+            ' The R-series lists no scan row.
+            If Main.dgvChannel.Rows.Count > 11 Then
+                Later("Scan Channel", ClickThrough)
+                DoubleClickRow(10)
+            End If
+            Later(" Radio Personality", ClickThrough)
+            Main.tsmRadioPersonality.PerformClick()
+        Next
+        Assert.That(Seen.Where(Function(t) Not t.EndsWith("Scan Channel") And Not t.EndsWith("Radio Personality")), [Is].EqualTo({"ALLARIA Connect Selection"}))
+        Assert.That(Seen, Has.Exactly(10).Items)
+    End Sub
+
     <Test>
     Public Sub RadioIdKeepsFingerCodeAndPassword()
         StartProgram()

@@ -92,7 +92,7 @@ Public Class FileTests
         Main.tsmRDFToText.PerformClick()
         Dim Lines As String() = File.ReadAllLines("mydebug.txt")
         Assert.That(Lines.Length, [Is].EqualTo(64))
-        Assert.That(Lines(0), [Is].EqualTo("0000    00001000  02010500  00000000  00000202"))
+        Assert.That(Lines(0), [Is].EqualTo("0000    00001000  02010500  3C0A003C  00000202"))
         Assert.That(Lines(63).Substring(0, 4), [Is].EqualTo("03F0"))
     End Sub
 

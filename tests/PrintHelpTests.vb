@@ -101,6 +101,24 @@ Public Class PrintHelpTests
         Assert.That(Said, Has.Count.EqualTo(2).And.All.Contains("Make sure you currently have access to a printer"))
     End Sub
 
+    ''' <summary>Each channel's decode and encode lines follow its own paging types, whatever row was selected.</summary>
+    <Test>
+    Public Sub EachChannelPrintsItsOwnPagingLines()
+        StartProgram()
+        RadioData.ChanStruct(0, 6) = RadioData.ChanStruct(0, 6) Or &H10           ' channel 1: 2-tone encode
+        RadioData.ChanStruct(1, 4) = RadioData.ChanStruct(1, 4) Or &H20           ' channel 2: DTMF decode 123
+        RadioData.DecodeInfo(1).DTMFSellDecode_NumDigits = 3
+        RadioData.DecodeInfo(1).DTMFSellDecodeData = {1, 2, 3, 0, 0, 0, 0}
+        RadioData.ChanStruct(2, 6) = RadioData.ChanStruct(2, 6) Or &H30           ' channel 3: Selcall encode 45
+        RadioData.EncodeInfo(2).DTMF_Sel_NumDigits = 2
+        RadioData.EncodeInfo(2).DTMFSellData = {4, 5, 0, 0, 0, 0, 0, 0, 0}
+        AnswerButton("Print", "OK")
+        Dim Channels() As String = Regex.Split(Flat(PrintedText(Sub() Main.mfilePrint.PerformClick())), "CHANNEL \d+_+")
+        Assert.That(Channels(1), Does.Contain("2-TONE ENCODE:").And.Contain("DECODE SETTINGS: NONE"))
+        Assert.That(Channels(2), Does.Contain("DTMF UNIT DECODE: 123").And.Contain("ENCODE SETTINGS: NONE"))
+        Assert.That(Channels(3), Does.Contain("SELCALL UNIT ENCODE: 45").And.Contain("DECODE SETTINGS: NONE"))
+    End Sub
+
     <Test>
     Public Sub HelpOpensTheHelpFileBesideTheProgram()
         StartProgram()
@@ -117,6 +135,26 @@ Public Class PrintHelpTests
         FakeOpener()
         Invoke(Main, "OnKeyDown", New KeyEventArgs(Keys.F1))
         Assert.That(WaitFor(Function() File.Exists(Opener) AndAlso File.ReadAllText(Opener).EndsWith(vbLf)), [Is].True)
+        Assert.That(File.ReadAllText(Opener).Trim(), [Is].EqualTo(HelpFile))
+    End Sub
+
+    ''' <summary>
+    ''' A modal window leaves frmMain's Help menu disabled, so F1 there calls its handler; F1 reaches
+    ''' the window through KeyPreview while a box has focus, and Alt+F4 closes it.
+    ''' </summary>
+    <Test>
+    Public Sub F1InADialogOpensHelpAndAltF4ClosesIt()
+        StartProgram()
+        FakeOpener()
+        Answer(" Radio Information", Sub(f)
+                                         Dim Box As RichTextBox = CType(f, frmReadOnlyHidden).rtbPw
+                                         Box.Focus()
+                                         Invoke(Box, "ProcessKeyMessage", Message.Create(Box.Handle, &H100, New IntPtr(Keys.F1), IntPtr.Zero))
+                                         WaitFor(Function() File.Exists(Opener) AndAlso File.ReadAllText(Opener).EndsWith(vbLf))
+                                         Invoke(f, "OnKeyDown", New KeyEventArgs(Keys.Alt Or Keys.F4))
+                                     End Sub)
+        Main.tsmRadioID.PerformClick()
+        Assert.That(Seen, [Is].EqualTo({"ALLARIA Connect Selection", " Radio Information"}))
         Assert.That(File.ReadAllText(Opener).Trim(), [Is].EqualTo(HelpFile))
     End Sub
 

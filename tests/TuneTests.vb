@@ -65,6 +65,8 @@ Public Class TuneTests
             CType(Ctl(Panels(p, 1)), RadioButton).Checked = True
             Dim LogBefore As Integer = RadioLog().Length
             Click(Panels(p, 2))
+            ' Tune starts from the stored value (one outside the slider's range starts in the middle).
+            Assert.That(Val(Ctl(Panels(p, 6)).Text), [Is].EqualTo(RadioMemory()(Panels(p, 7))), Panel)
             Slide(Panels(p, 3), 21)
             Assert.That(Val(Ctl(Panels(p, 6)).Text), [Is].EqualTo(21), Panel)
             Dim Traffic As String = RadioLog().Substring(LogBefore)
