@@ -124,7 +124,7 @@ Public Class PrintHelpTests
         StartProgram()
         FakeOpener()
         Main.menuHelp.PerformClick()
-        Assert.That(WaitFor(Function() File.Exists(Opener) AndAlso File.ReadAllText(Opener).EndsWith(vbLf)), [Is].True)
+        Assert.That(OpenerWritten(), [Is].True)
         Assert.That(File.ReadAllText(Opener).Trim(), [Is].EqualTo(HelpFile))
         Assert.That(File.ReadAllText(HelpFile), Does.Contain("Print Preview").And.Contain("Tune Radio"))
     End Sub
@@ -134,7 +134,7 @@ Public Class PrintHelpTests
         StartProgram()
         FakeOpener()
         Invoke(Main, "OnKeyDown", New KeyEventArgs(Keys.F1))
-        Assert.That(WaitFor(Function() File.Exists(Opener) AndAlso File.ReadAllText(Opener).EndsWith(vbLf)), [Is].True)
+        Assert.That(OpenerWritten(), [Is].True)
         Assert.That(File.ReadAllText(Opener).Trim(), [Is].EqualTo(HelpFile))
     End Sub
 
@@ -150,7 +150,7 @@ Public Class PrintHelpTests
                                          Dim Box As RichTextBox = CType(f, frmReadOnlyHidden).rtbPw
                                          Box.Focus()
                                          Invoke(Box, "ProcessKeyMessage", Message.Create(Box.Handle, &H100, New IntPtr(Keys.F1), IntPtr.Zero))
-                                         WaitFor(Function() File.Exists(Opener) AndAlso File.ReadAllText(Opener).EndsWith(vbLf))
+                                         OpenerWritten()
                                          Invoke(f, "OnKeyDown", New KeyEventArgs(Keys.Alt Or Keys.F4))
                                      End Sub)
         Main.tsmRadioID.PerformClick()
@@ -196,6 +196,11 @@ Public Class PrintHelpTests
         SavedPath = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", Folder & ":" & SavedPath)
     End Sub
+
+    ''' <summary>Waits until the fake xdg-open has written the whole line; False after 10 s.</summary>
+    Private Function OpenerWritten() As Boolean
+        Return WaitFor(Function() File.Exists(Opener) AndAlso File.ReadAllText(Opener).EndsWith(vbLf))
+    End Function
 
     ''' <summary>Opens File > Print Preview and counts its pages (its StartPage stops at the last).</summary>
     Private Function PreviewPages() As Integer
