@@ -11,33 +11,42 @@ Module DiskLayer
     Const RDF_Size As Integer = 1079
 
     ''' <summary>
-    ''' Reads the record at Path. False when the file is missing or is not a radio data file.
+    ''' Reads the record at Path. False when the file is missing, cannot be read or is not a radio
+    ''' data file.
     ''' </summary>
     Private Function ReadRecord(ByVal Path As String, ByRef Record As Radio2DataType) As Boolean
-        If Not File.Exists(Path) OrElse New FileInfo(Path).Length <> RDF_Size Then Return False
-        Using Reader As New BinaryReader(File.OpenRead(Path))
-            Record.FileID = Text.Encoding.ASCII.GetString(Reader.ReadBytes(10))
-            If Record.FileID <> RDF_FileID Then Return False
-            Record.RadioType = Reader.ReadByte()
-            Record.ModelName = Text.Encoding.ASCII.GetString(Reader.ReadBytes(25))
-            Record.fwrev = Reader.ReadSingle()
-            Record.Future = Reader.ReadBytes(13)
-            Record.BufLen = Reader.ReadInt16()
-            Record.Buf = Reader.ReadBytes(1024)
-        End Using
+        Try
+            If Not File.Exists(Path) OrElse New FileInfo(Path).Length <> RDF_Size Then Return False
+            Using Reader As New BinaryReader(File.OpenRead(Path))
+                Record.FileID = Text.Encoding.ASCII.GetString(Reader.ReadBytes(10))
+                If Record.FileID <> RDF_FileID Then Return False
+                Record.RadioType = Reader.ReadByte()
+                Record.ModelName = Text.Encoding.ASCII.GetString(Reader.ReadBytes(25))
+                Record.fwrev = Reader.ReadSingle()
+                Record.Future = Reader.ReadBytes(13)
+                Record.BufLen = Reader.ReadInt16()
+                Record.Buf = Reader.ReadBytes(1024)
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
         Return True
     End Function
 
     Private Function WriteRecord(ByVal Path As String, ByRef Record As Radio2DataType) As Boolean
-        Using Writer As New BinaryWriter(File.Create(Path))
-            Writer.Write(Text.Encoding.ASCII.GetBytes(Strings.Left(Record.FileID & Space(10), 10)))
-            Writer.Write(Record.RadioType)
-            Writer.Write(Text.Encoding.ASCII.GetBytes(Strings.Left(Record.ModelName & Space(25), 25)))
-            Writer.Write(Record.fwrev)
-            Writer.Write(Record.Future, 0, 13)
-            Writer.Write(Record.BufLen)
-            Writer.Write(Record.Buf, 0, 1024)
-        End Using
+        Try
+            Using Writer As New BinaryWriter(File.Create(Path))
+                Writer.Write(Text.Encoding.ASCII.GetBytes(Strings.Left(Record.FileID & Space(10), 10)))
+                Writer.Write(Record.RadioType)
+                Writer.Write(Text.Encoding.ASCII.GetBytes(Strings.Left(Record.ModelName & Space(25), 25)))
+                Writer.Write(Record.fwrev)
+                Writer.Write(Record.Future, 0, 13)
+                Writer.Write(Record.BufLen)
+                Writer.Write(Record.Buf, 0, 1024)
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
         Return True
     End Function
 

@@ -168,6 +168,7 @@ Partial Public Class frmMain
                     ResetStatusBar()
                     Cursor = System.Windows.Forms.Cursors.Default
                     Beep()
+                    EnableMenus("")
                     Exit Sub
                 End If
                 If Not ListenForModel(RadioType, ModelName, FreqVersion, MapId) Then
@@ -375,7 +376,8 @@ Partial Public Class frmMain
         Else
             If Not ListenForModel(0, ModelName, 0, MapId) Then
                 Beep()
-                MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
+                ' After the re-flash of a corrupt radio (InBoot) there is no message, as on Read.
+                If InBoot Then InBoot = False Else MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
                 Cursor = System.Windows.Forms.Cursors.Default
                 Show()
                 Exit Sub

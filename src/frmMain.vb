@@ -292,6 +292,7 @@ Partial Public Class frmMain
     Private Sub cmbType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbType.SelectedIndexChanged
         Dim DD_Index As Short = cmbType.SelectedIndex
         If Reading Or DD_Index < 0 Then Exit Sub
+        Dim LastResult As Short = SearchResult, LastName As String = ModelName, LastRev As Single = fwrev
         If Not SearchByDD_Index(DD_Index) Then Exit Sub
         ModelName = RTrim(RadioList(SearchResult).Name)
         fwrev = RadioList(SearchResult).fwrev
@@ -299,6 +300,8 @@ Partial Public Class frmMain
         ModelProperties()
         If Not Init_Channels() Then
             MsgBox("Error reading data file...", MsgBoxStyle.Critical, "File System Error")
+            SearchResult = LastResult : ModelName = LastName : fwrev = LastRev
+            ModelProperties()
             Reading = True
             cmbType.SelectedIndex = cmbTypeLastIndex
             Reading = False

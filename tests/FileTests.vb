@@ -86,6 +86,38 @@ Public Class FileTests
     End Sub
 
     <Test>
+    Public Sub AModelWhoseDefaultFileCannotBeReadLeavesThePreviousModelWhole()
+        Dim Broken As String = Path.Combine(Application.StartupPath, RTrim(RadioList(4).DefNamePref) & "_default.rdf")
+        Dim Kept As Byte() = File.ReadAllBytes(Broken)
+        File.WriteAllText(Broken, "not a radio file")
+        Try
+            AnswerButton("File System Error", "OK")
+            Main.cmbType.SelectedIndex = 4
+        Finally
+            File.WriteAllBytes(Broken, Kept)
+        End Try
+        Assert.That(Main.cmbType.SelectedIndex, [Is].EqualTo(0))
+        Assert.That(R_Series, [Is].False)
+        Dim Saved As String = Path.Combine(Dir, "radio.rdf")
+        AnswerFile(SaveFileDialog1, "Save As", Saved, "Save")
+        Main.mfileSave.PerformClick()
+        Dim Record As Byte() = File.ReadAllBytes(Saved)
+        Assert.That(Text.Encoding.ASCII.GetString(Record, 11, 25).TrimEnd(), [Is].EqualTo(RTrim(RadioList(0).Name)))
+        Assert.That(BitConverter.ToSingle(Record, 36), [Is].EqualTo(RadioList(0).fwrev))
+    End Sub
+
+    <Test>
+    Public Sub SavingIntoAFolderThatDoesNotExistGivesTheErrorMessage()
+        AnswerButton("Save As", "Save")
+        AnswerButton("File System Error", "OK")
+        SaveFileDialog1.InitialDirectory = Dir
+        SaveFileDialog1.FileName = Path.Combine(Dir, "missing", "radio.rdf")
+        Main.mfileSave.PerformClick()
+        Assert.That(Seen, [Is].EqualTo({"ALLARIA Connect Selection", "Save As", "File System Error"}))
+        Assert.That(Main.Visible)
+    End Sub
+
+    <Test>
     Public Sub RdfToTextWritesTheDumpOfTheOpenedFile()
         If File.Exists("mydebug.txt") Then File.Delete("mydebug.txt")
         AnswerFile(openFileDialog1, "Open", Path.Combine(Application.StartupPath, "PBS-147M_default.rdf"), "Open")

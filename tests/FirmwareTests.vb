@@ -80,15 +80,23 @@ Public Class FirmwareTests
     End Sub
 
     <Test>
-    Public Sub CorruptRadioIsOfferedTheReflashOnReadAndIsRepaired()
-        StartWithRadio("corrupt=true")
-        AnswerButton("Bad Firmware!", "Yes")
-        AnswerFile(open_FW_FileDialog, "Open", FirmwareFile("good.s19", Good), "Open")
-        AnswerButton("Firmware Upgrade", "OK")
-        Main.mradioRead.PerformClick()
-        Assert.That(Seen, [Is].EqualTo({"ALLARIA Connect Selection", "Bad Firmware!", "Open", "Firmware Upgrade"}))
-        Assert.That(File.ReadAllBytes(RadioImage & ".fw"), [Is].EqualTo(GoodImage()))
-        Assert.That(Comm.PingRadio(), [Is].True)
+    Public Sub CorruptRadioIsReflashedFromEachMenuItemAndThenReads()
+        For Each Item As String In {"mradioRead", "mradioProgram", "tsmradioFirmware"}
+            PrepareRadio()
+            MakeRadioImage(Sub(m) Text.Encoding.ASCII.GetBytes("Gate house").CopyTo(m, 152))
+            StartWithRadio("corrupt=true")
+            AnswerButton("Bad Firmware!", "Yes")
+            AnswerFile(open_FW_FileDialog, "Open", FirmwareFile("good.s19", Good), "Open")
+            AnswerButton("Firmware Upgrade", "OK")
+            CType(Field(Main, Item), ToolStripMenuItem).PerformClick()
+            Assert.That(Seen, [Is].EqualTo({"ALLARIA Connect Selection", "Bad Firmware!", "Open", "Firmware Upgrade"}), Item)
+            Assert.That(File.ReadAllBytes(RadioImage & ".fw"), [Is].EqualTo(GoodImage()), Item)
+            Assert.That(Main._menuFile_0.Enabled And Main._menuRadio_0.Enabled, Item)
+            Main.mradioRead.PerformClick()
+            Assert.That(WaitFor(Function() Main.txtCustID.Text = "Gate house"), Item)
+            Assert.That(Seen.Count, [Is].EqualTo(4), Item)
+            Done()
+        Next
     End Sub
 
     <Test>
