@@ -643,6 +643,8 @@ Module NewPrint
 
             Print_data.TxEnableBeep = CBool(IIf(ChanStruct(Chan, 8) And &H8, 1, 0))
 
+            Print_data.TXPwr = CBool(IIf(ChanStruct(Chan, 8) And &H20, 1, 0))
+
             Print_data.BusyChanTXInhibit = CBool(IIf(ChanStruct(Chan, 8) And &H4, 1, 0))
 
             Print_data.ScanResumeDelEN = CBool(IIf(ChanStruct(Chan, 8) And 1, 1, 0))
@@ -747,26 +749,27 @@ Module NewPrint
                 If (TTIndx = 0) Then
                     ' Custom Decode
                     s = "Custom  "
-                    If Not (RadioData.EncodeInfo(Chan).Tone1 = 0) Then
+                    If Not (RadioData.DecodeInfo(Chan).Tone1 = 0) Then
                         s = s + "     " + frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) + " Hz, "
                     End If
-                    s = s + frmMain.Conv2ToneDuration(RadioData.EncodeInfo(Chan).Duration1) + " sec"
+                    s = s + frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).Duration1) + " sec"
 
-                    If Not (RadioData.EncodeInfo(Chan).Tone2 = 0) Then
+                    If Not (RadioData.DecodeInfo(Chan).Tone2 = 0) Then
                         s = s + "     " + frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone2) + " Hz, "
                     End If
-                    s = s + frmMain.Conv2ToneDuration(RadioData.EncodeInfo(Chan).Duration2) + " sec"
+                    s = s + frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).Duration2) + " sec"
                 Else
                     ' Table numbers are shown offset by 90 while TwoToneTable is zero-based. For
                     ' example, TTIndx 1 prints "Table 91" and reads entry 0.
                     s = "Table " + CStr(TTIndx + 90)
                     ' Table durations are in 1/32 s and rounded to 2 places, so 40 gives 1.25 sec.
                     s = s + "     " + Math.Round(RadioData.TwoToneTable(TTIndx - 1).Tone1, 1).ToString + " Hz, " + Math.Round((RadioData.TwoToneTable(TTIndx - 1).Duration1 / 32), 2).ToString + " sec"
-                    s = s + "     " + Math.Round(CDbl(RadioData.TwoToneTable(TTIndx - 1).Tone2), 1).ToString + " Hz, " + Math.Round((RadioData.TwoToneTable(TTIndx - 1).Duration1 / 32), 2).ToString + " sec"
+                    s = s + "     " + Math.Round(CDbl(RadioData.TwoToneTable(TTIndx - 1).Tone2), 1).ToString + " Hz, " + Math.Round((RadioData.TwoToneTable(TTIndx - 1).Duration2 / 32), 2).ToString + " sec"
                 End If
                 Print_data.DecodeInfo = s
                 If RadioData.DecodeInfo(Chan).GroupCall Then
-                    If Not (RadioData.EncodeInfo(Chan).Tone1 = 0) Then
+                    s = ""
+                    If Not (RadioData.DecodeInfo(Chan).Tone1 = 0) Then
                         s = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) + " Hz, "
                     End If
                     s = s + frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).DurationAll) + " sec"
@@ -774,6 +777,7 @@ Module NewPrint
                     Print_data.DecodeGroupCall = s
                 End If
                 If RadioData.DecodeInfo(Chan).AllCall Then
+                    s = ""
                     If Not (RadioData.DecodeInfo(Chan).ToneAll = 0) Then
                         s = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).ToneAll) + " Hz, "
                     End If
@@ -819,7 +823,7 @@ Module NewPrint
                     ' Custom Encode
                     s = "Custom       "
                     If Not (RadioData.EncodeInfo(Chan).Tone1 = 0) Then
-                        s += frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) + " Hz, "
+                        s += frmMain.Conv2ToneFreq(RadioData.EncodeInfo(Chan).Tone1) + " Hz, "
                     End If
                     ' Encode durations are in 1/32 s, so 64 gives 2 sec.
                     l = RadioData.EncodeInfo(Chan).Duration1 / 32
@@ -829,7 +833,7 @@ Module NewPrint
                         s += Math.Round(RadioData.EncodeInfo(Chan).Duration1 / 32, 2).ToString + " sec"
                     End If
                     If Not (RadioData.EncodeInfo(Chan).Tone2 = 0) Then
-                        s += "     " + frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone2) + " Hz, "
+                        s += "     " + frmMain.Conv2ToneFreq(RadioData.EncodeInfo(Chan).Tone2) + " Hz, "
                     End If
                     l = RadioData.EncodeInfo(Chan).Duration2 / 32
                     If l > "7.96" Then
@@ -840,7 +844,7 @@ Module NewPrint
                 Else
                     s = "Table " + CStr(TTxIndx + 90)
                     s = s + "     " + Math.Round(RadioData.TwoToneTable(TTxIndx - 1).Tone1, 1).ToString + " Hz, " + Math.Round((RadioData.TwoToneTable(TTxIndx - 1).Duration1 / 32), 2).ToString + " sec"
-                    s = s + "     " + Math.Round(CDbl(RadioData.TwoToneTable(TTxIndx - 1).Tone2), 1).ToString + " Hz, " + Math.Round((RadioData.TwoToneTable(TTxIndx - 1).Duration1 / 32), 2).ToString + " sec"
+                    s = s + "     " + Math.Round(CDbl(RadioData.TwoToneTable(TTxIndx - 1).Tone2), 1).ToString + " Hz, " + Math.Round((RadioData.TwoToneTable(TTxIndx - 1).Duration2 / 32), 2).ToString + " sec"
                 End If
             End If
             Print_data.EncodeInfo = s

@@ -157,7 +157,7 @@ Module Range
         ' frequencies unset is accepted.
         If field.Text = "0" And field.Text = frmConvChnl.rtbTxFreq.Text Then Return True
 
-        If field.Text < thisMin Or field.Text > thisMax Then
+        If Val(field.Text) < thisMin Or Val(field.Text) > thisMax Then
             field.ForeColor = Drawing.Color.Red
             msgArray = {"Value must be between ", CStr(thisMin), "MHz and ", CStr(thisMax), "MHz"}
             MsgBox(String.Concat(msgArray), MsgBoxStyle.Exclamation, "Out of Range!")
@@ -183,7 +183,7 @@ Module Range
         If field.Text = "" Then field.Text = "0"
         If field.Text = "0" And field.Text = frmConvChnl.rtbTxFreq.Text Then Return True
 
-        If field.Text > thisMax Then
+        If Val(field.Text) > thisMax Then
             field.ForeColor = Drawing.Color.Red
             MsgBox("Value must be between " & thisMin & " and " & thisMax, MsgBoxStyle.Exclamation, "Out of Range!")
             field.ForeColor = Drawing.Color.Black
@@ -191,7 +191,7 @@ Module Range
             field.Text = ""
             CompareMinMax = False
             frmMain.Show()
-        ElseIf field.Text < thisMin Then
+        ElseIf Val(field.Text) < thisMin Then
             field.ForeColor = Drawing.Color.Red
             MsgBox("Value must be between " & thisMin & " and " & thisMax, MsgBoxStyle.Exclamation, "Out of Range!")
             field.ForeColor = Drawing.Color.Black
@@ -216,7 +216,7 @@ Module Range
         If field.Text = "" Then field.Text = "0"
         If field.Text = "0" And field.Text = frmConvChnl.rtbTxFreq.Text Then Return True
 
-        If field.Text > thisMax Then
+        If Val(field.Text) > thisMax Then
             field.ForeColor = Drawing.Color.Red
             msgArray = {"The value for """, field.AccessibleName, """ must be between ", CStr(thisMin), " and ", CStr(thisMax)}
             MsgBox(String.Concat(msgArray), MsgBoxStyle.Exclamation, "Out of Range!")
@@ -225,7 +225,7 @@ Module Range
             field.Text = ""
             CompareMinMaxRTB = False
             frmMain.Show()
-        ElseIf field.Text < thisMin Then
+        ElseIf Val(field.Text) < thisMin Then
             field.ForeColor = Drawing.Color.Red
             ' The first too-low entry with no previous value seeds OldValue with the min.
             If Globals.OldValue = "" Then

@@ -182,6 +182,8 @@ Module Types
         ''' uses the same bound as its attribute.
         ''' </summary>
         Public Sub Initialize()
+            ReDim FreqTable(122)
+            ReDim BWTable(122)
             ReDim TwoToneTable(8)
             IDCodeTable.Initialize()
             IDCodeTableDef.Initialize()
@@ -676,7 +678,7 @@ Module Types
         cnt = Len(hexn)
         For i = 1 To cnt
             str2num = str2num * 16
-            str2num = str2num + InStr("0123456789ABCD", Mid(hexn, i, 1)) - 1
+            str2num = str2num + InStr("0123456789ABCDEF", Mid(hexn, i, 1)) - 1
         Next i
     End Function
 

@@ -105,10 +105,9 @@ Partial Friend Class frmAdvancedOpt
                     ' tone unchanged and avoids dividing by zero.
                     If Val(rtbEncode1stTone.Text) <> 0 Then Temp_RadioData.EncodeInfo(SP).Tone1 = CType((3000000.0# / CType(rtbEncode1stTone.Text, Double)), Integer)
                     If rtbEncode1stDur.Text <> "" Then
-                        ' This is a text comparison, not a numeric one, so only text that sorts
-                        ' after "7.96" is capped. The cap stores 7.96 * 32 = 254.72, which CType
-                        ' rounds to 255, the largest value a Byte can hold.
-                        If rtbEncode1stDur.Text > "7.96" Then
+                        ' Anything above 7.96 seconds is capped. The cap stores 7.96 * 32 = 254.72,
+                        ' which CType rounds to 255, the largest value a Byte can hold.
+                        If Val(rtbEncode1stDur.Text) > 7.96 Then
                             Temp_RadioData.EncodeInfo(SP).Duration1 = CType(CSng("7.96") * 32.0!, Byte)
                         Else
                             ' Durations are stored in units of 1/32 second. For example, 0.5 s
@@ -119,7 +118,7 @@ Partial Friend Class frmAdvancedOpt
 
                     If Val(rtbEncode2ndTone.Text) <> 0 Then Temp_RadioData.EncodeInfo(SP).Tone2 = CType((3000000.0# / CType(rtbEncode2ndTone.Text, Double)), Integer)
                     If rtbEncode2ndDur.Text <> "" Then
-                        If rtbEncode2ndDur.Text > "7.96" Then
+                        If Val(rtbEncode2ndDur.Text) > 7.96 Then
                             Temp_RadioData.EncodeInfo(SP).Duration2 = CType(CSng("7.96") * 32.0!, Byte)
                         Else
                             Temp_RadioData.EncodeInfo(SP).Duration2 = CType(CType(rtbEncode2ndDur.Text, Double) * 32.0#, Byte)
@@ -380,7 +379,7 @@ Partial Friend Class frmAdvancedOpt
                 ' than rounded to Integer. For example, 1234 Hz gives about 2431.118.
                 If Val(rtbDecode1stTone.Text) <> 0 Then Temp_RadioData.DecodeInfo(SP).Tone1 = CType((3000000.0# / CType(rtbDecode1stTone.Text, Double)), Single)
                 If rtbDecode1stDur.Text <> "" Then
-                    If rtbDecode1stDur.Text > "7.96" Then
+                    If Val(rtbDecode1stDur.Text) > 7.96 Then
                         Temp_RadioData.DecodeInfo(SP).Duration1 = CType(CSng("7.96") * 32.0!, Byte)
                     Else
                         Temp_RadioData.DecodeInfo(SP).Duration1 = CType(CType(rtbDecode1stDur.Text, Double) * 32.0#, Byte)
@@ -389,16 +388,15 @@ Partial Friend Class frmAdvancedOpt
 
                 If Val(rtbDecode2ndTone.Text) <> 0 Then Temp_RadioData.DecodeInfo(SP).Tone2 = CType((3000000.0# / CType(rtbDecode2ndTone.Text, Double)), Single)
                 If rtbDecode2ndDur.Text <> "" Then
-                    If rtbDecode2ndDur.Text > "7.96" Then
+                    If Val(rtbDecode2ndDur.Text) > 7.96 Then
                         Temp_RadioData.DecodeInfo(SP).Duration2 = CType(CSng("7.96") * 32.0!, Byte)
                     Else
                         Temp_RadioData.DecodeInfo(SP).Duration2 = CType(CType(rtbDecode2ndDur.Text, Double) * 32.0#, Byte)
                     End If
                 End If
 
-                ' Unlike Tone1 and Tone2 there is no Val guard here, so when All Call is checked
-                ' the box must hold a nonzero number.
-                If chkAllCall.Checked = True Then Temp_RadioData.DecodeInfo(SP).ToneAll = CType((3000000.0# / CType(rtbDecodeAllCallTone.Text, Double)), Integer)
+                ' As with Tone1 and Tone2, a blank or zero box leaves the stored tone unchanged.
+                If chkAllCall.Checked = True And Val(rtbDecodeAllCallTone.Text) <> 0 Then Temp_RadioData.DecodeInfo(SP).ToneAll = CType((3000000.0# / CType(rtbDecodeAllCallTone.Text, Double)), Integer)
 
                 ' DurationAll is written when either All Call or Group Call is checked, so both
                 ' calls share one duration.
@@ -406,7 +404,7 @@ Partial Friend Class frmAdvancedOpt
                 Or (chkGroupCall.Checked = True) Then
                     ' This uses >=, so exactly "7.96" also stores 255, the same value the capped
                     ' 7.96 * 32 rounds to elsewhere.
-                    If rtbDecodeAllCallDur.Text >= "7.96" Then
+                    If Val(rtbDecodeAllCallDur.Text) >= 7.96 Then
                         ' 255 is the capped duration value, equal to 7.96 * 32 after rounding.
                         Temp_RadioData.DecodeInfo(SP).DurationAll = 255
                     Else

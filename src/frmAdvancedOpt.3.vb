@@ -316,8 +316,12 @@ Inherits System.Windows.Forms.Form
 
                 pnlDTMFDecode1.Enabled = False
                 pnl2ToneDecode1.Enabled = True
-                ' DecodeTableNumber must be 0-9. Any other value makes SelectedIndex throw, and
-                ' the method returns False through the error handler.
+                ' 0 means custom and 1-9 are presets. Anything above 9 is rewritten to 1 in
+                ' RadioData before it is selected, as for encode.
+                If RadioData.DecodeInfo(SP).DecodeTableNumber > 9 Then
+                    MsgBox("Decode Table number is out of range. The table number is being set to 1.", MsgBoxStyle.OkOnly, "Decode Table Error!")
+                    RadioData.DecodeInfo(SP).DecodeTableNumber = 1
+                End If
                 cmb2ToneDecodeTable.SelectedIndex = RadioData.DecodeInfo(SP).DecodeTableNumber
 
             End If

@@ -93,7 +93,7 @@ Partial Friend Class frmAdvancedOpt
             If TempTest Then
                 TempTest = sender.text <> ""
                 If TempTest Then
-                    If Val(sender.Text = 0) <> 0 Then
+                    If Val(sender.Text) = 0 Then
                         sender.Text = ""
                     End If
                 End If

@@ -60,10 +60,10 @@ Partial Friend Class frmAdvancedOpt
                 lblDecodeAllCallTone4.Enabled = True
                 ' A zero tone leaves the box unchanged rather than showing a converted zero.
                 If (Temp_RadioData.DecodeInfo(SP).ToneAll <> 0) Then
-                    rtbDecodeAllCallTone.Text = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(SP).ToneAll)
+                    rtbDecodeAllCallTone.Text = frmMain.Conv2ToneFreq(Temp_RadioData.DecodeInfo(SP).ToneAll)
                     Call CompareMinMax2(rtbDecodeAllCallTone)
                 End If
-                rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(RadioData.DecodeInfo(SP).DurationAll)
+                rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).DurationAll)
                 Call CompareMinMax2(rtbDecodeAllCallDur)
             End If
         Else
@@ -83,7 +83,7 @@ Partial Friend Class frmAdvancedOpt
                 ' In ID/SQ modes the shared duration stays disabled even with Group Call on.
                 If (CurrentMode <> 3) And (CurrentMode <> 2) Then 'SQ/ID
                     rtbDecodeAllCallDur.Enabled = True
-                    rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(RadioData.DecodeInfo(SP).DurationAll)
+                    rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).DurationAll)
                     lblDecodeAllCallTone4.Enabled = True
                 End If
             End If
@@ -138,11 +138,11 @@ Partial Friend Class frmAdvancedOpt
             If t = 0 Then 'User selects first item at equipment listing.
                 ' Zero tones leave their boxes unchanged, as in the decode handler.
                 If Temp_RadioData.EncodeInfo(SP).Tone1 <> 0 Then
-                    rtbEncode1stTone.Text = frmMain.Conv2ToneFreq(RadioData.EncodeInfo(SP).Tone1)
+                    rtbEncode1stTone.Text = frmMain.Conv2ToneFreq(Temp_RadioData.EncodeInfo(SP).Tone1)
                     Call CompareMinMax2(rtbEncode1stTone)
                 End If
                 If Temp_RadioData.EncodeInfo(SP).Tone2 <> 0 Then
-                    rtbEncode2ndTone.Text = frmMain.Conv2ToneFreq(RadioData.EncodeInfo(SP).Tone2)
+                    rtbEncode2ndTone.Text = frmMain.Conv2ToneFreq(Temp_RadioData.EncodeInfo(SP).Tone2)
                     Call CompareMinMax2(rtbEncode2ndTone)
                 End If
                 rtbEncode1stDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.EncodeInfo(SP).Duration1)
@@ -174,16 +174,16 @@ Partial Friend Class frmAdvancedOpt
             ' TwoToneTable(index - 1), as in cmbIDCode2.
             If t = 0 Then 'User selects first item at equipment listing.
                 If Temp_RadioData.DecodeInfo(SP).Tone1 <> 0 Then
-                    rtbDecode1stTone.Text = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(SP).Tone1)
+                    rtbDecode1stTone.Text = frmMain.Conv2ToneFreq(Temp_RadioData.DecodeInfo(SP).Tone1)
                     Call CompareMinMax2(rtbDecode1stTone)
                 End If
 
                 If Temp_RadioData.DecodeInfo(SP).Tone2 <> 0 Then
-                    rtbDecode2ndTone.Text = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(SP).Tone2)
+                    rtbDecode2ndTone.Text = frmMain.Conv2ToneFreq(Temp_RadioData.DecodeInfo(SP).Tone2)
                     Call CompareMinMax2(rtbDecode2ndTone)
                 End If
-                rtbDecode1stDur.Text = frmMain.Conv2ToneDuration(RadioData.DecodeInfo(SP).Duration1)
-                rtbDecode2ndDur.Text = frmMain.Conv2ToneDuration(RadioData.DecodeInfo(SP).Duration2)
+                rtbDecode1stDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).Duration1)
+                rtbDecode2ndDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).Duration2)
                 pnlPrimaryTones.Enabled = True
             Else
                 rtbDecode1stTone.Text = System.Math.Round(Temp_RadioData.TwoToneTable(t - 1).Tone1, 1)

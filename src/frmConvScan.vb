@@ -270,7 +270,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
         Dim j As Short
         Dim i As Short
-        Dim k As Integer
+        Dim k As Double
 
         Dim NC As Short
 
@@ -359,8 +359,8 @@ ErrorHandler:
             End Select
         Next NC
 
-        ' k is an Integer, so the quotient is rounded half to even. Raw values 240 to 255 give k =
-        ' 8 and show as 8. Lower values show the raw value / 32 to two places: 80 shows as 2.5.
+        ' Raw values 255 (7.97 s and up) show as 8, the value saved back as 255. Lower values show
+        ' the raw value / 32 to two places: 80 shows as 2.5.
         k = RadioData.ScanInfo.ResDel / 32
         If k >= Val("7.96") Then
             rtbScanResDel.Text = "8"

@@ -477,7 +477,8 @@ Partial Public Class frmMain
         With Me.rtbFreqHlp
             .Clear()
 
-            .SelectionIndent = .SelectionHangingIndent = 0
+            .SelectionIndent = 0
+            .SelectionHangingIndent = 0
 
             fnt10 = .SelectionFont
             txt = vbCr & "This radio was factory aligned for frequency and should require no adjustment. If adjustment is made make sure your equipment is calibrated." & vbCr & vbCr
@@ -604,7 +605,8 @@ Partial Public Class frmMain
         With Me.rtbDTMFDevHelp
             .Clear()
 
-            .SelectionIndent = .SelectionHangingIndent = 0
+            .SelectionIndent = 0
+            .SelectionHangingIndent = 0
 
             fnt13 = .SelectionFont
 
@@ -662,7 +664,8 @@ Partial Public Class frmMain
         With Me.rtbPowerHelp
             .Clear()
 
-            .SelectionIndent = .SelectionHangingIndent = 0
+            .SelectionIndent = 0
+            .SelectionHangingIndent = 0
 
             fnt14 = Me.rtbPowerHelp.SelectionFont
 

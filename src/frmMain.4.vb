@@ -72,8 +72,9 @@ Partial Public Class frmMain
                 End If
                 If Globals.NowTuning = 14 Or Globals.NowTuning = 15 Then
                     ' The UMAG scroll range is 0 to 78, set in TuneVoice, and the value sent is
-                    ' the distance from 69. For example, 69 sends 0 and 78 sends 9.
-                    TxMsg = TuningComm.formattedHex(Math.Abs(e.NewValue - 69), 2) 'settings for UMAG start at 69 on the scroll bar, up is increasing and down is decreasing
+                    ' the signed step from 69 as a byte, as the digital frequency adjust sends
+                    ' negative values. For example, 69 sends 0, 78 sends 9 and 60 sends -9 (&HF7).
+                    TxMsg = TuningComm.formattedHex((e.NewValue - 69) And &HFF, 2) 'settings for UMAG start at 69 on the scroll bar, up is increasing and down is decreasing
                 Else
                     TxMsg = TuningComm.formattedHex(e.NewValue, 2)
                 End If
@@ -251,6 +252,8 @@ Partial Public Class frmMain
                 rtbQCDevNB.SelectionAlignment = HorizontalAlignment.Center
             End If
         End If
+        ' As in TuneFreq: setting Value raises no Scroll, so the value is sent here.
+        TuningComm.SendDatatoRadio(TuningComm.formattedHex(_hsbAdjust_3.Value, 2))
 
         _hsbAdjust_3.Enabled = True
     End Sub
@@ -343,8 +346,8 @@ Partial Public Class frmMain
             If _hsbAdjust_4.Minimum <= OldValue And _hsbAdjust_4.Maximum >= OldValue Then
                 _hsbAdjust_4.Value = OldValue
             Else
-                ' For the UMAG range of 0 to 78 the midpoint is 39, which is 30 away from 69, so
-                ' the default sends 30, not 0.
+                ' For the UMAG range of 0 to 78 the midpoint is 39, which is 30 below 69, so
+                ' the default sends -30 (&HE2), not 0.
                 _hsbAdjust_4.Value = ((_hsbAdjust_4.Maximum - _hsbAdjust_4.Minimum) / 2) + _hsbAdjust_4.Minimum
                 If _OptSelect_10.Checked Then
                     rtbVoiceWB.Text = Str(_hsbAdjust_4.Value)
@@ -371,7 +374,7 @@ Partial Public Class frmMain
             End If
             If NowTuning = 14 Or NowTuning = 15 Then
                 'following line to track hsbAdjust_4.value instead of value in text box.
-                TxMsg = TuningComm.formattedHex(Math.Abs(_hsbAdjust_4.Value - 69), 2) 'settings for UMAG start at 69 on the scroll bar, up is increasing and down is decreasing
+                TxMsg = TuningComm.formattedHex((_hsbAdjust_4.Value - 69) And &HFF, 2) 'settings for UMAG start at 69 on the scroll bar, up is increasing and down is decreasing
                 TuningComm.SendDatatoRadio(TxMsg)
             Else
                 TxMsg = TuningComm.formattedHex(_hsbAdjust_4.Value, 2)

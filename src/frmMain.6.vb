@@ -203,7 +203,7 @@ Partial Public Class frmMain
                         ' Durations are counted in 1/32 second, so &H20 = 32 is 1 second.
                         tmpDesStr = tmpDesStr + Math.Round(RadioData.TwoToneTable(i - 1).Duration1 / 32, 2).ToString + " sec" + Chr(13) + Chr(10)
                         tmpDesStr = tmpDesStr + Math.Round(CDbl(RadioData.TwoToneTable(i - 1).Tone2), 1).ToString + " Hz, "
-                        tmpDesStr = tmpDesStr + Math.Round(RadioData.TwoToneTable(i - 1).Duration1 / 32, 2).ToString + " sec"
+                        tmpDesStr = tmpDesStr + Math.Round(RadioData.TwoToneTable(i - 1).Duration2 / 32, 2).ToString + " sec"
                     End If
                     If RadioData.DecodeInfo(Index).GroupCall = True Then
                         tmpDesStr = tmpDesStr + Chr(13) + Chr(10) + "Group " + Chr(13) + Chr(10)
@@ -212,7 +212,7 @@ Partial Public Class frmMain
                     End If
                     If RadioData.DecodeInfo(Index).AllCall = True Then
                         tmpDesStr = tmpDesStr + Chr(13) + Chr(10) + "All " + Chr(13) + Chr(10)
-                        If RadioData.DecodeInfo(Index).Tone1 <> 0 Then tmpDesStr = tmpDesStr + Conv2ToneFreq(RadioData.DecodeInfo(Index).ToneAll) + " Hz, "
+                        If RadioData.DecodeInfo(Index).ToneAll <> 0 Then tmpDesStr = tmpDesStr + Conv2ToneFreq(RadioData.DecodeInfo(Index).ToneAll) + " Hz, "
                         tmpDesStr = tmpDesStr + Conv2ToneDuration(RadioData.DecodeInfo(Index).DurationAll) + " sec"
                     End If
                 Else
@@ -257,7 +257,7 @@ Partial Public Class frmMain
                         tmpDesStr = tmpDesStr + Math.Round(RadioData.TwoToneTable(i - 1).Tone1, 1).ToString + " Hz, "
                         tmpDesStr = tmpDesStr + Math.Round(RadioData.TwoToneTable(i - 1).Duration1 / 32, 2).ToString + " sec" + Chr(13) + Chr(10)
                         tmpDesStr = tmpDesStr + Math.Round(CDbl(RadioData.TwoToneTable(i - 1).Tone2), 1).ToString + " Hz, "
-                        tmpDesStr = tmpDesStr + Math.Round(RadioData.TwoToneTable(i - 1).Duration1 / 32, 2).ToString + " sec"
+                        tmpDesStr = tmpDesStr + Math.Round(RadioData.TwoToneTable(i - 1).Duration2 / 32, 2).ToString + " sec"
                     End If
                 Else
                     MakeConvString.Add("None")

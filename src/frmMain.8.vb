@@ -211,7 +211,7 @@ Partial Public Class frmMain
             tagedFq = tagedFq & "  Brown Dot"
             table = 22
         ElseIf frequency = 464.55F Then
-            dst_Tag = ", Yellow Dot"
+            dst_Tag = " Yellow Dot"
             tagedFq = tagedFq & "  Yellow Dot"
             table = 23
         ElseIf frequency = 467.7625F Then

@@ -106,9 +106,13 @@ Partial Public Class frmMain
         ' Only trailing spaces are removed.
         RadioData.UserPrefs.EECust = RTrim(txtCustID.Text)
         OldValue = ""
-        ' CByte throws on empty or non-numeric text and on values outside 0 to 255. The exception
-        ' reaches the caller instead of a False return.
-        RadioData.UserPrefs.ChnlLim = CByte(rtbNumPosns.Text)
+        ' CByte throws on empty or non-numeric text and on values outside 0 to 255, which returns
+        ' False.
+        Try
+            RadioData.UserPrefs.ChnlLim = CByte(rtbNumPosns.Text)
+        Catch ex As Exception
+            Return False
+        End Try
         Return True
     End Function
     Private Sub LoadToolTips()
@@ -336,10 +340,10 @@ Partial Public Class frmMain
                 ' BytesToRead is read again and may be larger than BytesIn, so everything buffered
                 ' is read.
                 BytesIncoming = SerialPort1.BytesToRead
-                ' ReDim with an upper bound gives BytesIncoming + 1 elements. Only the first
-                ' BytesIncoming are filled.
+                ' ReDim with an upper bound gives BytesIncoming + 1 elements. Read may fill fewer,
+                ' so only the count it returns is shown.
                 ReDim varData(BytesIncoming)
-                SerialPort1.Read(varData, 0, BytesIncoming)
+                BytesIncoming = SerialPort1.Read(varData, 0, BytesIncoming)
                 ' Each byte is turned into a character one at a time through Chr.
                 Echo = CStr(Chr(varData(0)))
                 For ptr = 1 To (BytesIncoming - 1)

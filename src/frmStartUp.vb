@@ -49,7 +49,7 @@ Public Class frmStartUp
         End If
     End Sub
 
-    Private Sub picboxUSB_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles tlpUSB.MouseHover, lbl_USB.MouseHover, picboxUSB.MouseHover, picboxAudio.MouseHover, LBL_AudioJack.MouseHover
+    Private Sub picboxUSB_MouseHover(ByVal sender As Object, ByVal e As EventArgs) Handles tlpUSB.MouseHover, tlpAudioJack.MouseHover, lbl_USB.MouseHover, picboxUSB.MouseHover, picboxAudio.MouseHover, LBL_AudioJack.MouseHover
         ' Hand cursor over the clickable choices; the handler below restores the default
         ' elsewhere.
         Me.Cursor = Cursors.Hand

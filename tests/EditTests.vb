@@ -184,11 +184,48 @@ Public Class EditTests
         Assert.That(Row(1)(7), [Is].EqualTo("Unit 12A"))
     End Sub
 
+    ''' <summary>
+    ''' 2-tone decode from a stored table number past the list and a too-short shared duration:
+    ''' the box shows the working copy's reset duration, and All Call saves with its tone box blank.
+    ''' </summary>
+    <Test>
+    Public Sub TwoToneDecodeShowsAndSavesTheWorkingCopy()
+        StartProgram()
+        RadioData.ChanStruct(0, 4) = RadioData.ChanStruct(0, 4) Or &H10
+        RadioData.DecodeInfo(0).DecodeTableNumber = 12
+        RadioData.DecodeInfo(0).DurationAll = 2
+        RadioData.DecodeInfo(0).ToneAll = 0
+        ' The table message shows while the window loads: the window is answered once it is closed.
+        Later("Channel 1", Sub(f)
+                               Later("Decode Table Error!", Sub(m)
+                                                                Later("Channel 1 Paging Decode Settings", Sub(a)
+                                                                                                              Dim o As frmAdvancedOpt = a
+                                                                                                              AnswerButton("Group Call Error", "OK")
+                                                                                                              Click(o.chkGroupCall)
+                                                                                                              Click(o.chkAllCall)
+                                                                                                              Assert.That(o.rtbDecodeAllCallDur.Text, [Is].EqualTo("4"))
+                                                                                                              ClickButton(a, "OK")
+                                                                                                          End Sub)
+                                                                ClickButton(m, "OK")
+                                                            End Sub)
+                               CType(f, frmConvChnl).cmdPagingDecode.PerformClick()
+                               ClickOK(f)
+                           End Sub)
+        DoubleClickRow(0)
+        Assert.That(Seen.Skip(1), [Is].EqualTo({"Channel 1", "Decode Table Error!", "Channel 1 Paging Decode Settings", "Group Call Error"}))
+        Assert.That(RadioData.DecodeInfo(0).AllCall And RadioData.DecodeInfo(0).GroupCall, [Is].True)
+        Assert.That({RadioData.DecodeInfo(0).DecodeTableNumber, RadioData.DecodeInfo(0).DurationAll}, [Is].EqualTo({1, 128}))
+    End Sub
+
     <Test>
     Public Sub ScanRowEditsTheScanList()
         StartProgram()
-        Answer("Scan Channel", Sub(f)
+        Later("Scan Channel", Sub(f)
                                    Dim s As frmConvScan = f
+                                   Invoke(s, "rtbScan_Enter", s.rtbScanResDel, EventArgs.Empty)
+                                   s.rtbScanResDel.Text = "."
+                                   AnswerButton("Out of Range!", "OK")
+                                   Invoke(s, "rtbScan_Leave", s.rtbScanResDel, EventArgs.Empty)
                                    Click(s.chkScanEnable)
                                    For k As Integer = 0 To 6
                                        CType(CallByName(s, "_cmbScanChnl_" & k, CallType.Get), ComboBox).SelectedIndex = k + 1
@@ -196,6 +233,7 @@ Public Class EditTests
                                    ClickButton(f, "OK")
                                End Sub)
         DoubleClickRow(10)
+        Assert.That(Seen.Last(), [Is].EqualTo("Out of Range!"))
         Assert.That(RadioData.ScanInfo.List.Take(RadioData.ScanInfo.ListLen), [Is].EqualTo({0, 1, 2, 3, 4, 5, 6}))
         Assert.That(Row(10).Take(2), [Is].EqualTo({"On", "1, 2, 3, 4, 5, 6, 7"}))
 
@@ -355,6 +393,13 @@ Public Class EditTests
 
         Main.txtCustID.Text = "Base" & vbTab & " 7"
         Assert.That(Main.txtCustID.Text, [Is].EqualTo("Base 7"))
+
+        ' A menu takes no focus, so a box still being edited is saved as it stands.
+        Invoke(Main, "rtb_Enter", Count, EventArgs.Empty)
+        Count.Text = ""
+        AnswerButton("Form System Error", "OK")
+        Main.mfileSave.PerformClick()
+        Assert.That(Seen.Last(), [Is].EqualTo("Form System Error"))
     End Sub
 
 End Class

@@ -101,11 +101,31 @@ Public Class PrintHelpTests
         Assert.That(Said, Has.Count.EqualTo(2).And.All.Contains("Make sure you currently have access to a printer"))
     End Sub
 
-    ''' <summary>Each channel's decode and encode lines follow its own paging types, whatever row was selected.</summary>
+    ''' <summary>
+    ''' Each channel's decode and encode lines follow its own paging types, whatever row was
+    ''' selected, and show its own tones, durations and power.
+    ''' </summary>
     <Test>
     Public Sub EachChannelPrintsItsOwnPagingLines()
         StartProgram()
-        RadioData.ChanStruct(0, 6) = RadioData.ChanStruct(0, 6) Or &H10           ' channel 1: 2-tone encode
+        RadioData.ChanStruct(0, 6) = RadioData.ChanStruct(0, 6) Or &H10           ' channel 1: custom 2-tone encode
+        RadioData.EncodeInfo(0).TwoToneTable = 0
+        RadioData.EncodeInfo(0).Tone1 = 2000 : RadioData.EncodeInfo(0).Duration1 = 32   ' 1500 Hz, 1 s
+        RadioData.EncodeInfo(0).Tone2 = 1500 : RadioData.EncodeInfo(0).Duration2 = 64   ' 2000 Hz, 2 s
+        RadioData.DecodeInfo(0).Tone1 = 3000 : RadioData.DecodeInfo(0).Tone2 = 3000
+        RadioData.ChanStruct(3, 4) = RadioData.ChanStruct(3, 4) Or &H10           ' channel 4: custom 2-tone decode, high power
+        RadioData.ChanStruct(3, 8) = RadioData.ChanStruct(3, 8) Or &H20
+        RadioData.DecodeInfo(3).DecodeTableNumber = 0
+        RadioData.DecodeInfo(3).Tone1 = 3000 : RadioData.DecodeInfo(3).Duration1 = 32   ' 1000 Hz, 1 s
+        RadioData.DecodeInfo(3).Tone2 = 2000 : RadioData.DecodeInfo(3).Duration2 = 64   ' 1500 Hz, 2 s
+        RadioData.DecodeInfo(3).GroupCall = True : RadioData.DecodeInfo(3).AllCall = True
+        RadioData.DecodeInfo(3).ToneAll = 0 : RadioData.DecodeInfo(3).DurationAll = 96
+        RadioData.EncodeInfo(3).Tone1 = 0 : RadioData.EncodeInfo(3).Duration1 = 8
+        RadioData.ChanStruct(4, 4) = RadioData.ChanStruct(4, 4) Or &H10           ' channel 5: table 91 both ways
+        RadioData.ChanStruct(4, 6) = RadioData.ChanStruct(4, 6) Or &H10
+        RadioData.DecodeInfo(4).DecodeTableNumber = 1 : RadioData.EncodeInfo(4).TwoToneTable = 1
+        RadioData.TwoToneTable(0).Tone1 = 1000 : RadioData.TwoToneTable(0).Duration1 = 32
+        RadioData.TwoToneTable(0).Tone2 = 1500 : RadioData.TwoToneTable(0).Duration2 = 64
         RadioData.ChanStruct(1, 4) = RadioData.ChanStruct(1, 4) Or &H20           ' channel 2: DTMF decode 123
         RadioData.DecodeInfo(1).DTMFSellDecode_NumDigits = 3
         RadioData.DecodeInfo(1).DTMFSellDecodeData = {1, 2, 3, 0, 0, 0, 0}
@@ -114,9 +134,12 @@ Public Class PrintHelpTests
         RadioData.EncodeInfo(2).DTMFSellData = {4, 5, 0, 0, 0, 0, 0, 0, 0}
         AnswerButton("Print", "OK")
         Dim Channels() As String = Regex.Split(Flat(PrintedText(Sub() Main.mfilePrint.PerformClick())), "CHANNEL \d+_+")
-        Assert.That(Channels(1), Does.Contain("2-TONE ENCODE:").And.Contain("DECODE SETTINGS: NONE"))
+        Assert.That(Channels(1), Does.Contain("2-TONE ENCODE: Custom 1500 Hz, 1 sec 2000 Hz, 2 sec").And.Contain("DECODE SETTINGS: NONE"))
         Assert.That(Channels(2), Does.Contain("DTMF UNIT DECODE: 123").And.Contain("ENCODE SETTINGS: NONE"))
         Assert.That(Channels(3), Does.Contain("SELCALL UNIT ENCODE: 45").And.Contain("DECODE SETTINGS: NONE"))
+        Assert.That(Channels(4), Does.Contain("2-TONE DECODE: Custom 1000 Hz, 1 sec 1500 Hz, 2 sec ALL CALL DECODE: 3 sec GROUP CALL DECODE: 1000 Hz, 3 sec"))
+        Assert.That(Channels(4), Does.Contain("POWER SETTING: HIGH"))
+        Assert.That(Channels(5), Does.Contain("2-TONE DECODE: Table 91 1000 Hz, 1 sec 1500 Hz, 2 sec").And.Contain("2-TONE ENCODE: Table 91 1000 Hz, 1 sec 1500 Hz, 2 sec"))
     End Sub
 
     <Test>

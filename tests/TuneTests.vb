@@ -67,6 +67,9 @@ Public Class TuneTests
             Click(Panels(p, 2))
             ' Tune starts from the stored value (one outside the slider's range starts in the middle).
             Assert.That(Val(Ctl(Panels(p, 6)).Text), [Is].EqualTo(RadioMemory()(Panels(p, 7))), Panel)
+            ' and the radio is set to it.
+            Dim Stored As String = "live value " & RadioMemory()(Panels(p, 7))
+            Assert.That(WaitFor(Function() RadioLog().Substring(LogBefore).Contains(Stored)), [Is].True, Panel)
             Slide(Panels(p, 3), 21)
             Assert.That(Val(Ctl(Panels(p, 6)).Text), [Is].EqualTo(21), Panel)
             Dim Traffic As String = RadioLog().Substring(LogBefore)
