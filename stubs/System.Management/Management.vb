@@ -1,6 +1,6 @@
 ' Management.vb - stand-in for the System.Management assembly (Windows WMI), which Mono
 ' does not implement (it throws NotImplementedException). It has only what FindPorts3 in
-' frmMain.9.vb calls, and answers its two WQL queries from the devices plugged in right now:
+' frmMain.PortsAndGrid.vb calls, and answers its two WQL queries from the devices plugged in right now:
 '   Select * from Win32_USBControllerDevice
 '   Select * From Win32_PnPEntity [Where DeviceID = '<id, backslashes doubled>']
 ' The plugged-in devices are the files of the folder named by TORVEVAN_DEVICES (default
