@@ -320,7 +320,7 @@ ClosePort:
     Public Function InBuftoRadioData(ByRef inbuf As Byte()) As Boolean
         Dim ii As Int16, j As Int32, IsBadTone As Boolean, idx As Integer
         Dim k As Integer, I As Integer
-        Dim dupofst As Integer, xorofst As Integer, Tone As Single
+        Dim Duration1Steps As Integer, Duration2Steps As Integer, Tone As Single
 
         InBuftoRadioData = False
         ' now copy in data
@@ -590,17 +590,17 @@ ClosePort:
                 IsBadTone = True
             End If
             RadioData.TwoToneTable(ii).Tone2 = Math.Floor(Tone * 10) / 10
-            dupofst = CInt(inbuf(I + 3))
-            If dupofst < 8 Then
+            Duration1Steps = CInt(inbuf(I + 3))
+            If Duration1Steps < 8 Then
                 IsBadTone = True
             End If
-            xorofst = CInt(inbuf(I + 6))
-            If xorofst < 8 Then
+            Duration2Steps = CInt(inbuf(I + 6))
+            If Duration2Steps < 8 Then
                 IsBadTone = True
             End If
 
-            RadioData.TwoToneTable(ii).Duration1 = CByte(dupofst)
-            RadioData.TwoToneTable(ii).Duration2 = CByte(xorofst)
+            RadioData.TwoToneTable(ii).Duration1 = CByte(Duration1Steps)
+            RadioData.TwoToneTable(ii).Duration2 = CByte(Duration2Steps)
         Next
         If IsBadTone Then
             MsgBox("Out of range value in Two Tone Table. Default values will be used!", vbOKOnly, "Bad Two Tone Table")

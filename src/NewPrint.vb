@@ -443,7 +443,7 @@ Module NewPrint
             ' For a table frequency, RxFreq and TxFreq are not set, so only the table entry is
             ' printed.
             If data.TableFreq <> 0 Then
-                s = Space(2) + "TABLE FREQUENCY:" + Space(32 - Len(Space(2) + "TABLE FREQUENCY:")) + data.TableFreq.ToString + ", " + FormatFreq(RadioData.FreqTable(TableFreqStr(data.TableFreq)))
+                s = Space(2) + "TABLE FREQUENCY:" + Space(32 - Len(Space(2) + "TABLE FREQUENCY:")) + data.TableFreq.ToString + ", " + FormatFreq(RadioData.FreqTable(TableFreqIndex(data.TableFreq)))
                 ' The second column starts at character 50, so the text before it must stay
                 ' shorter than 50 characters.
                 t = s + Space(50 - Len(s)) + "QUIET CALL:     " + QC_DQC_Table(CInt(data.RxSCC))

@@ -33,11 +33,11 @@ Module Range
         Dim char_Renamed As Byte
         Dim okChars As String
         Dim i As Short
-        Dim thisType, fieldstring As String
+        Dim typedText, fieldstring As String
 
         If field.Text = "" Then Exit Sub
 
-        thisType = field.Text
+        typedText = field.Text
         fieldstring = field.Tag
         ' The min must be parsed before goodKey runs, since integer fields only accept "-" when
         ' the min is negative.
@@ -46,8 +46,8 @@ Module Range
         ParseFieldType(fieldstring)
 
         okChars = ""
-        For i = 1 To Len(thisType)
-            char_Renamed = Asc((Mid(thisType, i, 1)))
+        For i = 1 To Len(typedText)
+            char_Renamed = Asc((Mid(typedText, i, 1)))
             If goodKey(thisFieldType, char_Renamed) Then
                 okChars = okChars + Chr(char_Renamed)
             Else

@@ -446,36 +446,36 @@ Module Types
         If Val(inFreq) = 0 Then Return 0
 
         If VHFmodel = True Then
-            Dim MHz_Int As Double = Val(inFreq) * 1000000
+            Dim FreqHz As Double = Val(inFreq) * 1000000
             ' Step counts go through Long, so float error under half a hertz in the hertz value
             ' rounds away and an exact grid frequency gets a remainder of exactly 0.
-            Dim Interv_5kHz As Long = (MHz_Int + 1562.5) \ 3125
-            Dim Interv_10kHz As Long = (MHz_Int + 1250) \ 2500
-            Dim FreqRem_5kHz As Long = Math.Abs(MHz_Int - (Interv_5kHz * 3125))
-            Dim FreqRem_10kHz As Long = Math.Abs(MHz_Int - (Interv_10kHz * 2500))
+            Dim Steps3125 As Long = (FreqHz + 1562.5) \ 3125
+            Dim GridSteps As Long = (FreqHz + 1250) \ 2500
+            Dim Rem3125 As Long = Math.Abs(FreqHz - (Steps3125 * 3125))
+            Dim GridRem As Long = Math.Abs(FreqHz - (GridSteps * 2500))
 
             ' The 2.5 kHz grid is tested first, so a frequency on both grids (a multiple of 12.5
             ' kHz) takes the unflagged form. A frequency on neither grid returns 0.
-            If FreqRem_10kHz = 0 Then
+            If GridRem = 0 Then
                 'EEDLFRX = FREQ * 400 - 47616
                 FreqHex = CInt(inFreq * 400) - 47616
-            ElseIf FreqRem_5kHz = 0 Then
+            ElseIf Rem3125 = 0 Then
                 'EEDLFRX = (FREQ * 320 - 30000) Or &H8000
                 FreqHex = (CInt(inFreq * 320) - 30000) Or &H8000
             End If
         Else
-            Dim MHz_Int As Double = Val(inFreq) * 1000000
-            Dim Interv_5kHz As Long = (MHz_Int + 1562.5) \ 3125
-            Dim Interv_10kHz As Long = (MHz_Int + 3125) \ 6250
-            Dim FreqRem_5kHz As Long = Math.Abs(MHz_Int - (Interv_5kHz * 3125))
-            Dim FreqRem_10kHz As Long = Math.Abs(MHz_Int - (Interv_10kHz * 6250))
+            Dim FreqHz As Double = Val(inFreq) * 1000000
+            Dim Steps3125 As Long = (FreqHz + 1562.5) \ 3125
+            Dim GridSteps As Long = (FreqHz + 3125) \ 6250
+            Dim Rem3125 As Long = Math.Abs(FreqHz - (Steps3125 * 3125))
+            Dim GridRem As Long = Math.Abs(FreqHz - (GridSteps * 6250))
 
             ' Every multiple of 6250 Hz is also a multiple of 3125 Hz, so the flagged branch below
             ' only gets odd multiples of 3.125 kHz.
-            If FreqRem_10kHz = 0 Then
+            If GridRem = 0 Then
                 'EEDLFRX = FREQ * 160 - 47616
                 FreqHex = CInt(inFreq * 160) - 47616
-            ElseIf FreqRem_5kHz = 0 Then
+            ElseIf Rem3125 = 0 Then
                 'EEDLFRX = (FREQ * 320 - 125000) Or &H8000
                 FreqHex = (CInt(inFreq * 320) - 125000) Or &H8000
             End If
@@ -623,7 +623,7 @@ Module Types
 
     End Function
 
-    Public Function TableFreqStr(ByVal Index As Integer) As Integer
+    Public Function TableFreqIndex(ByVal Index As Integer) As Integer
         'Returns the index of the frequency in the frequency Table
         Dim Freq_Str As String = ""
         Dim i As Integer

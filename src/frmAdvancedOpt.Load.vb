@@ -76,22 +76,22 @@ Inherits System.Windows.Forms.Form
                 ElseIf (CurrentMode = ADV_2TONE) Then '2 tone encoding has been programmed
                     pnlDTMF_Encode.Enabled = False
                     pnl2Tone.Enabled = True
-                    Dim SubTestEncOne, SubDurationEncOne, SubTestEncTwo, SubDurationEncTwo As String
+                    Dim SubToneEncOne, SubDurationEncOne, SubToneEncTwo, SubDurationEncTwo As String
                     ' "custom" takes index 0, so presets fill indexes 1-9 and a table number can
                     ' be used directly as SelectedIndex.
                     cmbIDCode2.Items.Insert(0, "custom")
                     For I As Short = 0 To 8
                         ' Tones are rounded to one decimal and always shown with one: 1000 shows
                         ' as "1,000.0 Hz" where grouping is on, 852.34 as "852.3 Hz".
-                        SubTestEncOne = "    " & FormatNumber(System.Math.Round(RadioData.TwoToneTable(I).Tone1, 1), 1) & " Hz"
+                        SubToneEncOne = "    " & FormatNumber(System.Math.Round(RadioData.TwoToneTable(I).Tone1, 1), 1) & " Hz"
                         ' Durations are stored in 1/32 second steps: 8 shows "0.25 Sec", 16 shows
                         ' "0.5 Sec", 256 shows "8 Sec".
                         SubDurationEncOne = "  " & System.Math.Round(RadioData.TwoToneTable(I).Duration1 / 32, 2) & " Sec"
-                        SubTestEncTwo = "    " & FormatNumber(System.Math.Round(RadioData.TwoToneTable(I).Tone2, 1), 1) & " Hz"
+                        SubToneEncTwo = "    " & FormatNumber(System.Math.Round(RadioData.TwoToneTable(I).Tone2, 1), 1) & " Hz"
                         SubDurationEncTwo = "  " & System.Math.Round(RadioData.TwoToneTable(I).Duration2 / 32, 2) & " Sec"
                         ' Preset entries are labelled 91 to 99. Index 1 shows "91", index 9 shows
                         ' "99".
-                        cmbIDCode2.Items.Insert(I + 1, (I + 91) & SubTestEncOne & SubDurationEncOne & SubTestEncTwo & SubDurationEncTwo)
+                        cmbIDCode2.Items.Insert(I + 1, (I + 91) & SubToneEncOne & SubDurationEncOne & SubToneEncTwo & SubDurationEncTwo)
                     Next I
                     ' 0 means custom and 1-9 are presets. Anything above 9 is rewritten to 1 in
                     ' RadioData before it is selected.
@@ -273,7 +273,7 @@ Inherits System.Windows.Forms.Form
 
             ElseIf (CurrentMode = ADV_2TONE) Then 'first call 2 tone decode
 
-                Dim SubTestDecOne, SubDurationDecOne, SubTestDecTwo, SubDurationDecTwo As String
+                Dim SubToneDecOne, SubDurationDecOne, SubToneDecTwo, SubDurationDecTwo As String
                 ' As with encode, index 0 is "custom" so DecodeTableNumber maps straight to the
                 ' combo index.
                 cmb2ToneDecodeTable.Items.Insert(0, "custom")
@@ -304,12 +304,12 @@ Inherits System.Windows.Forms.Form
 
                 For I As Short = 0 To 8
 
-                    SubTestDecOne = "    " & FormatNumber(System.Math.Round(RadioData.TwoToneTable(I).Tone1, 1), 1) & " Hz"
+                    SubToneDecOne = "    " & FormatNumber(System.Math.Round(RadioData.TwoToneTable(I).Tone1, 1), 1) & " Hz"
                     SubDurationDecOne = "  " & System.Math.Round(RadioData.TwoToneTable(I).Duration1 / 32, 2) & " Sec"
-                    SubTestDecTwo = "    " & FormatNumber(System.Math.Round(RadioData.TwoToneTable(I).Tone2, 1), 1) & " Hz"
+                    SubToneDecTwo = "    " & FormatNumber(System.Math.Round(RadioData.TwoToneTable(I).Tone2, 1), 1) & " Hz"
                     SubDurationDecTwo = "  " & System.Math.Round(RadioData.TwoToneTable(I).Duration2 / 32, 2) & " Sec"
 
-                    cmb2ToneDecodeTable.Items.Insert(I + 1, (I + 91) & SubTestDecOne & SubDurationDecOne & SubTestDecTwo & SubDurationDecTwo)
+                    cmb2ToneDecodeTable.Items.Insert(I + 1, (I + 91) & SubToneDecOne & SubDurationDecOne & SubToneDecTwo & SubDurationDecTwo)
 
                 Next I
 

@@ -14,7 +14,7 @@ Partial Friend Class frmConvChnl
         Dim i As Short
         Dim RxFreq1 As String
         Dim ErrMsg As Exception
-        Dim FreqString As Integer
+        Dim FreqValue As Integer
 
         rtbRxFreq.Text = ""
         rtbTxFreq.Text = ""
@@ -90,8 +90,8 @@ Partial Friend Class frmConvChnl
             cmbRxFrqTable.SelectedIndex = 0
             ' A direct frequency is passed to freqToStr as one 16-bit value, byte 0 high and byte
             ' 1 low.
-            FreqString = RadioData.ChanStruct(SP, 0) * 256 + RadioData.ChanStruct(SP, 1)
-            rtbRxFreq.Text = freqToStr(FreqString)
+            FreqValue = RadioData.ChanStruct(SP, 0) * 256 + RadioData.ChanStruct(SP, 1)
+            rtbRxFreq.Text = freqToStr(FreqValue)
             ' Bit 7 of byte 8 set means wideband, so the narrow box is checked when the bit is
             ' clear.
             If (RadioData.ChanStruct(SP, 8) And &H80) = &H80 Then
@@ -142,8 +142,8 @@ Partial Friend Class frmConvChnl
             If Strings.Left(RxFreq1, 1) = 0 Then
                 rtbTxFreq.Text = rtbRxFreq.Text
             Else
-                FreqString = RadioData.ChanStruct(SP, 2) * 256 + RadioData.ChanStruct(SP, 3)
-                rtbTxFreq.Text = freqToStr(FreqString)
+                FreqValue = RadioData.ChanStruct(SP, 2) * 256 + RadioData.ChanStruct(SP, 3)
+                rtbTxFreq.Text = freqToStr(FreqValue)
             End If
         End If
 

@@ -20,16 +20,16 @@ Partial Public Class frmMain
     Public Function MakeConvString(ByRef Index As Short) As ArrayList
         Dim i As Short
         Dim FreqStr As String
-        Dim FreqTableStr As String
+        Dim SquelchStr As String
         Dim Freq As Integer
         Dim tmpDesStr As String = ""
         Dim tmpByte As Byte
         Dim tmpInt As Integer
         Dim TableVal As String
-        Dim FreqTableDesc, FreqTableTag As String
+        Dim FreqTableNum, FreqTableTag As String
 
-        FreqTableStr = ""
-        FreqTableDesc = ""
+        SquelchStr = ""
+        FreqTableNum = ""
         FreqTableTag = ""
         ' A failing statement is skipped and the next one runs, so the list is still built.
         On Error Resume Next
@@ -54,16 +54,16 @@ Partial Public Class frmMain
                 ' A 9-bit code from bit 0 of byte 4 plus byte 5, shown in octal and padded to
                 ' three digits. For example, bytes &H81,&H23 give &H8123, then &H123 = 291, giving
                 ' "DQC 443".
-                FreqTableStr = "DQC " + Microsoft.VisualBasic.Right("00" + Oct(tmpInt And &H1FFS), 3)
+                SquelchStr = "DQC " + Microsoft.VisualBasic.Right("00" + Oct(tmpInt And &H1FFS), 3)
             Else
                 ' Only byte 5 is used as the list index here. Bit 0 of byte 4 counts only for
                 ' digital codes.
                 tmpByte = tmpInt And &HFF
-                FreqTableStr = frmConvChnl.cmbRxScc.Items.Item(BcdToBin(tmpByte))
+                SquelchStr = frmConvChnl.cmbRxScc.Items.Item(BcdToBin(tmpByte))
             End If
 
             MakeConvString.Add(FreqStr)
-            MakeConvString.Add(FreqTableStr)
+            MakeConvString.Add(SquelchStr)
 
             'If receive and transmit are different, transmit is not "None"
             If (RadioData.ChanStruct(Index, 2) <> 0) Or (RadioData.ChanStruct(Index, 3) <> 0) Then
@@ -72,14 +72,14 @@ Partial Public Class frmMain
                 tmpInt = RadioData.ChanStruct(Index, 6) And &H81
                 tmpInt = tmpInt * 256 + RadioData.ChanStruct(Index, 7)
                 If tmpInt > 32767 Then
-                    FreqTableStr = "DQC " + Microsoft.VisualBasic.Right("00" + Oct(tmpInt And &H1FFS), 3)
+                    SquelchStr = "DQC " + Microsoft.VisualBasic.Right("00" + Oct(tmpInt And &H1FFS), 3)
                 Else
                     tmpByte = tmpInt And &HFF
-                    FreqTableStr = frmConvChnl.cmbTxScc.Items.Item(BcdToBin(tmpByte))
+                    SquelchStr = frmConvChnl.cmbTxScc.Items.Item(BcdToBin(tmpByte))
                 End If
 
                 MakeConvString.Add(FreqStr)
-                MakeConvString.Add(FreqTableStr)
+                MakeConvString.Add(SquelchStr)
             Else
                 MakeConvString.Add("None")
                 MakeConvString.Add("None")
@@ -117,25 +117,25 @@ Partial Public Class frmMain
             ' i indexes FreqTable and BWTable at the same position it was found in the model's
             ' frequency table.
             FreqStr = FormatFreq(RadioData.FreqTable(i))
-            TblNumb = dot_star_tag(RadioData.FreqTable(i), CByte(RadioData.BWTable(i)), FreqTableDesc, FreqTableTag)
-            ' The call's return value is replaced at once, so TblNumb ends up as FreqTableDesc +
+            TblNumb = dot_star_tag(RadioData.FreqTable(i), CByte(RadioData.BWTable(i)), FreqTableNum, FreqTableTag)
+            ' The call's return value is replaced at once, so TblNumb ends up as FreqTableNum +
             ' FreqTableTag.
-            TblNumb = FreqTableDesc + FreqTableTag
+            TblNumb = FreqTableNum + FreqTableTag
             tmpInt = RadioData.ChanStruct(Index, 4) And &H81
             tmpInt = tmpInt * 256 + RadioData.ChanStruct(Index, 5)
             If tmpInt > 32767 Then
-                FreqTableStr = "DQC " + Microsoft.VisualBasic.Right("00" + Oct(tmpInt And &H1FFS), 3)
+                SquelchStr = "DQC " + Microsoft.VisualBasic.Right("00" + Oct(tmpInt And &H1FFS), 3)
             Else
                 tmpByte = tmpInt And &HFF
-                FreqTableStr = frmConvChnl.cmbRxScc.Items.Item(BcdToBin(tmpByte))
+                SquelchStr = frmConvChnl.cmbRxScc.Items.Item(BcdToBin(tmpByte))
             End If
 
             MakeConvString.Add(FreqStr)
-            MakeConvString.Add(FreqTableStr)
+            MakeConvString.Add(SquelchStr)
 
             'User table freq has the same transmit and receive freq
             MakeConvString.Add(FreqStr)
-            MakeConvString.Add(FreqTableStr)
+            MakeConvString.Add(SquelchStr)
         End If
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         'Add Decode mode type

@@ -531,9 +531,9 @@ Partial Public Class frmMain
 
     Private Sub LoadChannelData()
 
-        Dim arra As New ArrayList
-        Dim lochb As Short
-        Dim special As Integer
+        Dim ChanStrings As New ArrayList
+        Dim ChanIndex As Short
+        Dim Chan As Integer
         Dim jj As Integer
         Dim CurrentRow As Integer
         Dim x As Integer
@@ -558,7 +558,7 @@ Partial Public Class frmMain
 
         ' Headers are set before any 5-tone rows are inserted. The scan and WX labels therefore
         ' stay on their own rows as those rows shift down, and the inserted rows have no number.
-        Call SetColWidth()
+        Call NumberRowHeaders()
 
         tmsTuneRadio.Enabled = True
         rtbNumPosns.Text = RadioData.UserPrefs.ChnlLim
@@ -568,46 +568,46 @@ Partial Public Class frmMain
         jj = RadioData.UserPrefs.ChnlLim
         ' x counts the rows inserted so far, and every row index after an insert is offset by it.
         x = 0
-        For special = 0 To Globals.MaxChans - 1
+        For Chan = 0 To Globals.MaxChans - 1
 
             ' The first ChnlLim channels are marked as in use.
-            If special < RadioData.UserPrefs.ChnlLim Then
-                dgvChannel.Rows(special + x).Cells(0).Value = "On"
+            If Chan < RadioData.UserPrefs.ChnlLim Then
+                dgvChannel.Rows(Chan + x).Cells(0).Value = "On"
             End If
 
             ' A channel with both of its first two bytes set to zero is shown as deleted.
-            If RadioData.ChanStruct(special, 0) = 0 And RadioData.ChanStruct(special, 1) = 0 Then
-                dgvChannel.Rows(special + x).Cells(1).Value = "Deleted"
+            If RadioData.ChanStruct(Chan, 0) = 0 And RadioData.ChanStruct(Chan, 1) = 0 Then
+                dgvChannel.Rows(Chan + x).Cells(1).Value = "Deleted"
             Else
-                lochb = special
-                arra = MakeConvString(lochb)
-                ' If MakeConvString changes lochb, the loop carries on from that value.
-                special = lochb
+                ChanIndex = Chan
+                ChanStrings = MakeConvString(ChanIndex)
+                ' If MakeConvString changes ChanIndex, the loop carries on from that value.
+                Chan = ChanIndex
 
-                dgvChannel.Rows(special + x).Cells(1).Value = TblNumb
-                dgvChannel.Rows(special + x).Cells(2).Value = arra(0)
-                dgvChannel.Rows(special + x).Cells(3).Value = arra(1)
-                dgvChannel.Rows(special + x).Cells(4).Value = arra(4)
-                dgvChannel.Rows(special + x).Cells(5).Value = arra(2)
-                dgvChannel.Rows(special + x).Cells(6).Value = arra(3)
-                dgvChannel.Rows(special + x).Cells(7).Value = arra(6)
+                dgvChannel.Rows(Chan + x).Cells(1).Value = TblNumb
+                dgvChannel.Rows(Chan + x).Cells(2).Value = ChanStrings(0)
+                dgvChannel.Rows(Chan + x).Cells(3).Value = ChanStrings(1)
+                dgvChannel.Rows(Chan + x).Cells(4).Value = ChanStrings(4)
+                dgvChannel.Rows(Chan + x).Cells(5).Value = ChanStrings(2)
+                dgvChannel.Rows(Chan + x).Cells(6).Value = ChanStrings(3)
+                dgvChannel.Rows(Chan + x).Cells(7).Value = ChanStrings(6)
 
                 'Check if its a 5-tone call channel
-                If arra(4) <> "None" Or arra(6) <> "None" Then
+                If ChanStrings(4) <> "None" Or ChanStrings(6) <> "None" Then
                     'We need to add another row...
                     x = x + 1
-                    dgvChannel.Rows.Insert(special + x, "", "", "", "", arra(5), "", "", arra(7))
+                    dgvChannel.Rows.Insert(Chan + x, "", "", "", "", ChanStrings(5), "", "", ChanStrings(7))
                 End If
             End If
 
-        Next special
+        Next Chan
 
         'Add Scan Memory and WX CH
         If Globals.ScanChan = True Then
 
             If RadioData.UserPrefs.CSCANENB = True Then
                 ' The scan row sits at index 10 plus the inserted rows, which matches the "Scan"
-                ' header given to row 11 in SetColWidth.
+                ' header given to row 11 in NumberRowHeaders.
                 dgvChannel.Rows(10 + x).Cells(0).Value = "On"
             End If
 
@@ -637,7 +637,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub SetColWidth()
+    Private Sub NumberRowHeaders()
 
         Dim j As Short
         Dim rowIn As DataGridViewRow

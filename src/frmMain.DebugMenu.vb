@@ -20,7 +20,7 @@ Partial Public Class frmMain
     End Enum
 
     Private Sub tsmRDFToText_Click(sender As Object, e As EventArgs) Handles tsmRDFToText.Click
-        Dim regbank As String
+        Dim DumpFileName As String
         Dim tmpInt, j As Short
 
         If Not RecallRadioData() Then
@@ -35,17 +35,17 @@ Partial Public Class frmMain
         End If
 
         'delete the file...
-        regbank = "mydebug.txt"
+        DumpFileName = "mydebug.txt"
         ' The file is emptied first because the writer below appends. The relative name resolves
         ' against the current directory.
-        If Not File.Exists(regbank) Then
-            File.Create(regbank).Dispose()
+        If Not File.Exists(DumpFileName) Then
+            File.Create(DumpFileName).Dispose()
         Else
-            My.Computer.FileSystem.DeleteFile(regbank)
-            File.Create(regbank).Dispose()
+            My.Computer.FileSystem.DeleteFile(DumpFileName)
+            File.Create(DumpFileName).Dispose()
         End If
 
-        Dim sw As New StreamWriter(regbank, True)
+        Dim sw As New StreamWriter(DumpFileName, True)
         'open the debug file...
         Dim tmpstr As String = ""
         tmpInt = 0
@@ -83,10 +83,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tsmProgHexFile_Click(sender As Object, e As EventArgs) Handles tsmProgHexFile.Click
-        Dim str As String = ""
-        Dim maxDataVer As Single
-        Dim maxCode As Byte
-        Dim verTif As Integer
+        Dim ModelName As String = ""
+        Dim FwVersion As Single
+        Dim RadioType As Byte
+        Dim MapId As Integer
 
         ProgramAll = True
         MyCancel = False
@@ -101,7 +101,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If ProgramRadio(maxCode, str, maxDataVer, verTif) Then
+        If ProgramRadio(RadioType, ModelName, FwVersion, MapId) Then
             EnableMenus("")
             MsgBox("Radio Programming Complete.", MsgBoxStyle.OkOnly, "Radio Programming")
         Else
@@ -244,7 +244,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     'Need to remove tabs from Customer ID.  Doesn't do well in the radio.
-    Private Sub rtbCustID_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCustID.TextChanged
+    Private Sub txtCustID_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCustID.TextChanged
         Dim junk As String
         If InStr(sender.text, Chr(9)) > 0 Then
             junk = Replace(sender.text, Chr(9), "")

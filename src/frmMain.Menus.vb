@@ -11,7 +11,7 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub mEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tmsFrequency_Table.Click, tmsTuneRadio.Click
         Dim ModelName As String = ""
-        Dim FreqVersion As Single
+        Dim FwVersion As Single
         Dim RadioType As Byte
         Select Case eventSender.name
             Case "tmsFrequency_Table"
@@ -31,7 +31,7 @@ Partial Public Class frmMain
                     pnlMain.BringToFront()
                     Cursor = System.Windows.Forms.Cursors.Default
                     Exit Sub
-                ElseIf Not ListenForModel(RadioType, ModelName, FreqVersion, MemMapId) Then
+                ElseIf Not ListenForModel(RadioType, ModelName, FwVersion, MemMapId) Then
                     Beep()
                     MsgBox("Radio is not detected or is busy! Please wait" & ControlChars.NewLine & "before trying again.", MsgBoxStyle.Critical, "No Radio!")
                     Show()
@@ -145,7 +145,7 @@ Partial Public Class frmMain
     Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mradioProgram.Click, AutoRead.Click, mradioTerminal.Click
         Dim PrgmPro As Boolean
         Dim ModelName As String = ""
-        Dim FreqVersion As Single
+        Dim FwVersion As Single
         Dim RadioType As Byte
         Dim MapId As Integer
         Dim ReadPro As Boolean
@@ -171,7 +171,7 @@ Partial Public Class frmMain
                     EnableMenus("")
                     Exit Sub
                 End If
-                If Not ListenForModel(RadioType, ModelName, FreqVersion, MapId) Then
+                If Not ListenForModel(RadioType, ModelName, FwVersion, MapId) Then
                     Beep()
                     MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
                     Show()
@@ -199,7 +199,7 @@ Partial Public Class frmMain
                         EnableMenus("")
                         Exit Sub
                     Else
-                        If ProgramRadio(RadioType, ModelName, FreqVersion, MapId) Then
+                        If ProgramRadio(RadioType, ModelName, FwVersion, MapId) Then
                             EnableMenus("")
                             MsgBox("Radio Programming Complete.", MsgBoxStyle.OkOnly, "Radio Programming")
                         Else

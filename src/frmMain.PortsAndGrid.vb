@@ -274,7 +274,7 @@ Partial Public Class frmMain
         Searching4Com = True
         Dim colUSB As System.Management.ManagementObjectCollection = objSearch.Get
         Dim Device As System.Management.ManagementObject
-        Dim varSN As String
+        Dim DeviceName As String
         Dim InDeviceID As Boolean
         Dim sublocation As Short
         StatusResponse = False
@@ -305,14 +305,14 @@ Partial Public Class frmMain
                 InDeviceID = CBool(InStr(usb("DeviceID").ToString, "USB\VID_0425&PID_041C\", CompareMethod.Binary))
                 If (InDeviceID) Then
                     ' Get the name of the device 
-                    varSN = usb("Name").ToString
+                    DeviceName = usb("Name").ToString
 
                     StatusResponse = True
                     ' Name looks like "USB Serial Device (COM12)". "COM" starts at 20, so
                     ' sublocation is 23, ")" is at 25, and Mid gives "12". CShort throws if the
                     ' name has no "COM" or ")".
-                    sublocation = CShort(InStr(varSN, "COM", CompareMethod.Binary) + 3)
-                    CurrComPort = CShort(Mid$(varSN, sublocation, InStr((varSN), ")", CompareMethod.Binary) - sublocation))
+                    sublocation = CShort(InStr(DeviceName, "COM", CompareMethod.Binary) + 3)
+                    CurrComPort = CShort(Mid$(DeviceName, sublocation, InStr((DeviceName), ")", CompareMethod.Binary) - sublocation))
                     ' The flag is cleared on both exits so WndProc can react to device changes
                     ' again.
                     Searching4Com = False

@@ -42,10 +42,10 @@ L0:
 
         'Hidden Area
         rtbFinger.Text = RadioData.Hidden.FINGER
-        Dim rtbDate As Date = FrmtBasedate()
+        Dim BaseDate As Date = FrmtBasedate()
         ' EEDLFW is a day count from FrmtBasedate, and CLng rounds the base to a whole day. For
         ' example, an EEDLFW of 10 shows the date ten days after the base date.
-        lblDLFW.Text = Date.FromOADate(RadioData.Hidden.EEDLFW + CLng(rtbDate.ToOADate()))
+        lblDLFW.Text = Date.FromOADate(RadioData.Hidden.EEDLFW + CLng(BaseDate.ToOADate()))
 
         ' Provide the correct Programming Password for this session.
         If RadioData.Hidden.Password = LastPW Then
