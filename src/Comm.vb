@@ -578,23 +578,23 @@ ClosePort:
             RadioData.TwoToneTable(ii).RingTone = CBool(IIf((inbuf(I) And &H1) = &H1, True, False))
             RadioData.TwoToneTable(ii).MonTrip = CBool(IIf((inbuf(I) And &H10) = &H10, True, False))
             RadioData.TwoToneTable(ii).Xpond = CBool(IIf((inbuf(I) And &H4) = &H4, True, False))
-            idx = CInt(inbuf(I + 1) * 256 + (inbuf(I + 2)))
+            idx = inbuf(I + 1) * 256 + (inbuf(I + 2))
             If idx Then Tone = CSng(3000000 / idx)
             If Tone < 300 Or Tone > 1500 Then
                 IsBadTone = True
             End If
             RadioData.TwoToneTable(ii).Tone1 = Math.Floor(Tone * 10) / 10
-            idx = CInt(inbuf(I + 4) * 256 + inbuf(I + 5))
+            idx = inbuf(I + 4) * 256 + inbuf(I + 5)
             If idx Then Tone = CSng(3000000 / idx)
             If Tone < 300 Or Tone > 1500 Then
                 IsBadTone = True
             End If
             RadioData.TwoToneTable(ii).Tone2 = Math.Floor(Tone * 10) / 10
-            Duration1Steps = CInt(inbuf(I + 3))
+            Duration1Steps = inbuf(I + 3)
             If Duration1Steps < 8 Then
                 IsBadTone = True
             End If
-            Duration2Steps = CInt(inbuf(I + 6))
+            Duration2Steps = inbuf(I + 6)
             If Duration2Steps < 8 Then
                 IsBadTone = True
             End If
@@ -632,7 +632,7 @@ ClosePort:
         On Error GoTo L0
         RadioData.NXDNPrefs.NXDN_Flag0 = inbuf(318)
         RadioData.NXDNPrefs.NXDN_CD_Mode = RadioData.NXDNPrefs.NXDN_Flag0 And &H3
-        RadioData.NXDNPrefs.SUID = CInt(inbuf(319) * 256 + inbuf(320)) - 32768
+        RadioData.NXDNPrefs.SUID = inbuf(319) * 256 + inbuf(320) - 32768
 
         For ii = 0 To 0
             With RadioData.NXDNPrefs
@@ -650,10 +650,10 @@ ClosePort:
                 End If
                 .RXRAN(ii) = CInt(inbuf(322 + (ii * 10)))
                 .TXRAN(ii) = CInt(inbuf(323 + (ii * 13)))
-                .RXGroupVoice(ii) = CInt(inbuf(324 + (ii * 10)) * 256 + inbuf(325 + (ii * 10))) - 32768
-                .DigitalPrimary(ii) = CInt(inbuf(326 + (ii * 10)) * 256 + inbuf(327 + (ii * 10))) - 32768
-                .DigitalSecondary(ii) = CInt(inbuf(328 + (ii * 10)) * 256 + inbuf(329 + (ii * 10))) - 32768
-                .DestID(ii) = CInt(inbuf(330 + (ii * 10)) * 256 + inbuf(331 + (ii * 10))) - 32768
+                .RXGroupVoice(ii) = inbuf(324 + (ii * 10)) * 256 + inbuf(325 + (ii * 10)) - 32768
+                .DigitalPrimary(ii) = inbuf(326 + (ii * 10)) * 256 + inbuf(327 + (ii * 10)) - 32768
+                .DigitalSecondary(ii) = inbuf(328 + (ii * 10)) * 256 + inbuf(329 + (ii * 10)) - 32768
+                .DestID(ii) = inbuf(330 + (ii * 10)) * 256 + inbuf(331 + (ii * 10)) - 32768
             End With
         Next
         On Error GoTo 0
@@ -799,10 +799,10 @@ L0:
             addr = 381 + ctr * 7
             outBuf(addr) = 0
             outBuf(addr + 1) = RadioData.EncodeInfo(ctr).Tone1 \ 256
-            outBuf(addr + 2) = CInt(RadioData.EncodeInfo(ctr).Tone1 Mod 256)
+            outBuf(addr + 2) = RadioData.EncodeInfo(ctr).Tone1 Mod 256
             outBuf(addr + 3) = RadioData.EncodeInfo(ctr).Duration1
             outBuf(addr + 4) = RadioData.EncodeInfo(ctr).Tone2 \ 256
-            outBuf(addr + 5) = CInt(RadioData.EncodeInfo(ctr).Tone2 Mod 256)
+            outBuf(addr + 5) = RadioData.EncodeInfo(ctr).Tone2 Mod 256
             outBuf(addr + 6) = RadioData.EncodeInfo(ctr).Duration2
             outBuf(ctr + 451) = RadioData.EncodeInfo(ctr).TwoToneTable
 

@@ -493,7 +493,7 @@ Module Types
         ' entry, so 0 reads back as an unused frequency.
         If inFreq <= 0 Then Return ""
 
-        VHFbitSet = IIf(CInt(inFreq) And &H8000, True, False)
+        VHFbitSet = IIf(inFreq And &H8000, True, False)
         If VHFbitSet = True Then
             ValLessVHFbit = (inFreq And &H7FFFS)
         Else
@@ -594,7 +594,7 @@ Module Types
 
 
         ' i indexes the band's frequency table and is also used to index FreqTable and BWTable.
-        TblNumb = frmMain.dot_star_tag(CSng(RadioData.FreqTable(CDbl(i))), CByte(RadioData.BWTable(CDbl(i))), rowStr, colStr)
+        TblNumb = frmMain.dot_star_tag(RadioData.FreqTable(i), CByte(RadioData.BWTable(i)), rowStr, colStr)
         ' TblNumb is rebuilt as row followed by column, the reverse of StrMake.
         TblNumb = rowStr & colStr
 
@@ -625,7 +625,6 @@ Module Types
 
     Public Function TableFreqIndex(ByVal Index As Integer) As Integer
         'Returns the index of the frequency in the frequency Table
-        Dim Freq_Str As String = ""
         Dim i As Integer
 
         If VHFmodel = True Then
@@ -673,10 +672,8 @@ Module Types
     Public Function str2num(ByVal hexn As String) As Integer
         'Convert Hex to decimal
         Dim i As Integer
-        Dim cnt As Integer
         str2num = 0
-        cnt = Len(hexn)
-        For i = 1 To cnt
+        For i = 1 To Len(hexn)
             str2num = str2num * 16
             str2num = str2num + InStr("0123456789ABCDEF", Mid(hexn, i, 1)) - 1
         Next i
@@ -689,10 +686,8 @@ Module Types
     Public Function hex2num(ByVal hexn As String) As Object
         'Standard Hex convertion
         Dim i As Integer
-        Dim cnt As Integer
         Dim num As Integer = 0
-        cnt = Len(hexn)
-        For i = 1 To cnt
+        For i = 1 To Len(hexn)
             num = num * 16
             num = num + InStr("0123456789ABCDEF", Mid(hexn, i, 1)) - 1
         Next i
@@ -701,7 +696,7 @@ Module Types
 
     Public Function BoolWideNarrow(ByRef var As Boolean) As String
         ' True means narrow bandwidth.
-        Return IIf(CBool(var), "Narrow", "Wide")
+        Return IIf(var, "Narrow", "Wide")
     End Function
 
 End Module

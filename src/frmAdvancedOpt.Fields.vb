@@ -158,8 +158,7 @@ Partial Friend Class frmAdvancedOpt
         Dim CurrentControl As Control = Me.ActiveControl
         Try
             ' ActiveControl can be Nothing, and the empty Catch then leaves Label1 unchanged.
-            Dim CurrentControlName As String = CurrentControl.Name
-            Label1.Text = CurrentControlName
+            Label1.Text = CurrentControl.Name
         Catch ex As Exception
         End Try
     End Sub

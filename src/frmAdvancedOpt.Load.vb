@@ -44,7 +44,7 @@ Inherits System.Windows.Forms.Form
                         ' gives "A", 13 gives "D". A value of 14 or more gives an empty string and
                         ' drops out of the code. A negative value throws and ends in the error
                         ' handler.
-                        temp = temp & CStr(Mid("0123456789ABCD", RadioData.EncodeInfo(SP).DTMFSellData(j) + 1, 1))
+                        temp = temp & Mid("0123456789ABCD", RadioData.EncodeInfo(SP).DTMFSellData(j) + 1, 1)
                     Next j
                     rtbEncodeUnitCode.Text = temp
                     rtbEncodeUnitCode.SelectionAlignment = HorizontalAlignment.Center
@@ -67,7 +67,7 @@ Inherits System.Windows.Forms.Form
 
                         ' The DTMF alphabet adds "*" for 14 and "#" for 15 to the Selcall one.
                         ' Values above 15 give an empty string.
-                        temp = temp & (CStr(Mid("0123456789ABCD*#", RadioData.EncodeInfo(SP).DTMFSellData(j) + 1, 1)))
+                        temp = temp & Mid("0123456789ABCD*#", RadioData.EncodeInfo(SP).DTMFSellData(j) + 1, 1)
                     Next j
                     rtbEncodeUnitCode.Text = temp
                     rtbEncodeUnitCode.SelectionAlignment = HorizontalAlignment.Center
@@ -112,7 +112,7 @@ Inherits System.Windows.Forms.Form
 
                     For j As Short = 0 To RadioData.EncodeInfo(SP).DTMF_Sel_NumDigits - 1
 
-                        temp = temp & CStr(Mid("0123456789ABCD", RadioData.EncodeInfo(SP).DTMFSellData(j) + 1, 1))
+                        temp = temp & Mid("0123456789ABCD", RadioData.EncodeInfo(SP).DTMFSellData(j) + 1, 1)
                     Next j
                     rtbEncodeUnitCode.Text = temp
                     rtbEncodeUnitCode.SelectionAlignment = HorizontalAlignment.Center
@@ -124,7 +124,7 @@ Inherits System.Windows.Forms.Form
 
                     For j As Short = 0 To RadioData.EncodeInfo(SP).DTMF_Sel_NumDigits - 1
 
-                        temp = temp & (CStr(Mid("0123456789ABCD*#", RadioData.EncodeInfo(SP).DTMFSellData(j) + 1, 1)))
+                        temp = temp & Mid("0123456789ABCD*#", RadioData.EncodeInfo(SP).DTMFSellData(j) + 1, 1)
                     Next j
                     rtbEncodeUnitCode.Text = temp
                     rtbEncodeUnitCode.SelectionAlignment = HorizontalAlignment.Center
@@ -179,7 +179,7 @@ Inherits System.Windows.Forms.Form
                 ' An empty code (zero digits) leaves the field blank.
                 For j As Short = 0 To RadioData.DecodeInfo(SP).DTMFSellDecode_NumDigits - 1
 
-                    temp = temp & CStr(Mid("0123456789ABCD", RadioData.DecodeInfo(SP).DTMFSellDecodeData(j) + 1, 1))
+                    temp = temp & Mid("0123456789ABCD", RadioData.DecodeInfo(SP).DTMFSellDecodeData(j) + 1, 1)
                 Next j
                 rtbDecodeUnitCode.Text = temp
                 rtbDecodeUnitCode.SelectionAlignment = HorizontalAlignment.Center
@@ -190,7 +190,7 @@ Inherits System.Windows.Forms.Form
                 If chkGroupCall.Checked Then
                     For j As Short = 0 To RadioData.DecodeInfo(SP).DTMF_Group_NumDigits - 1
 
-                        temp = temp & CStr(Mid("0123456789ABCD", RadioData.DecodeInfo(SP).DTMF_Group_Data(j) + 1, 1))
+                        temp = temp & Mid("0123456789ABCD", RadioData.DecodeInfo(SP).DTMF_Group_Data(j) + 1, 1)
                     Next j
                     rtbGrpCall.Text = temp
                     rtbGrpCall.SelectionAlignment = HorizontalAlignment.Center
@@ -203,7 +203,7 @@ Inherits System.Windows.Forms.Form
                 If chkAllCall.Checked Then
                     For j As Short = 0 To RadioData.DecodeInfo(SP).DTMF_All_NumDigits - 1
 
-                        temp = temp & CStr(Mid("0123456789ABCD", RadioData.DecodeInfo(SP).DTMF_All_Data(j) + 1, 1))
+                        temp = temp & Mid("0123456789ABCD", RadioData.DecodeInfo(SP).DTMF_All_Data(j) + 1, 1)
                     Next j
                     rtbAllCall.Text = temp
                     rtbAllCall.SelectionAlignment = HorizontalAlignment.Center
@@ -243,7 +243,7 @@ Inherits System.Windows.Forms.Form
 
                     ' Unit, group and all-call codes use the DTMF alphabet here, including "*" and
                     ' "#".
-                    temp = temp & CStr(Mid("0123456789ABCD*#", RadioData.DecodeInfo(SP).DTMFSellDecodeData(j) + 1, 1))
+                    temp = temp & Mid("0123456789ABCD*#", RadioData.DecodeInfo(SP).DTMFSellDecodeData(j) + 1, 1)
                 Next j
                 rtbDecodeUnitCode.Text = temp
                 rtbDecodeUnitCode.SelectionAlignment = HorizontalAlignment.Center
@@ -252,7 +252,7 @@ Inherits System.Windows.Forms.Form
                 If chkGroupCall.Checked Then
                     For j As Short = 0 To RadioData.DecodeInfo(SP).DTMF_Group_NumDigits - 1
 
-                        temp = temp & CStr(Mid("0123456789ABCD*#", RadioData.DecodeInfo(SP).DTMF_Group_Data(j) + 1, 1))
+                        temp = temp & Mid("0123456789ABCD*#", RadioData.DecodeInfo(SP).DTMF_Group_Data(j) + 1, 1)
                     Next j
                     rtbGrpCall.Text = temp
                     rtbGrpCall.SelectionAlignment = HorizontalAlignment.Center
@@ -263,7 +263,7 @@ Inherits System.Windows.Forms.Form
                 If chkAllCall.Checked Then
                     For j As Short = 0 To RadioData.DecodeInfo(SP).DTMF_All_NumDigits - 1
 
-                        temp = temp & CStr(Mid("0123456789ABCD*#", RadioData.DecodeInfo(SP).DTMF_All_Data(j) + 1, 1))
+                        temp = temp & Mid("0123456789ABCD*#", RadioData.DecodeInfo(SP).DTMF_All_Data(j) + 1, 1)
                     Next j
                     rtbAllCall.Text = temp
                     rtbAllCall.SelectionAlignment = HorizontalAlignment.Center
@@ -382,7 +382,6 @@ PQC_DataError:
         frmConvChnl.Encode = frmConvChnl.Encode
 
 
-        Dim FormType As Boolean = frmConvChnl.Encode
 
         Dim tipString As String
 

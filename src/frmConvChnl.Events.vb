@@ -268,8 +268,7 @@ Partial Friend Class frmConvChnl
         ' ActiveControl can be Nothing, and the exception from reading its Name is swallowed so
         ' the timer keeps running.
         Try
-            Dim s As String = x.Name
-            Label1.Text = s
+            Label1.Text = x.Name
         Catch ex As Exception
         End Try
     End Sub

@@ -1,4 +1,3 @@
-Imports TORVEVAN.Radio_Types
 Imports TORVEVAN.Globals
 Imports TORVEVAN.Types
 Imports TORVEVAN.Range

@@ -133,7 +133,6 @@ Friend Class frmConvScan
 
     Private Sub frmConvScan_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = e.KeyCode
-        Dim Shift As Short = e.KeyData \ &H10000
 
         If KeyCode = System.Windows.Forms.Keys.F1 Then
             'show help file
@@ -268,7 +267,6 @@ ErrorHandler:
     ''' </summary>
     Public Function LoadConvScanData() As Boolean
         On Error GoTo ErrorHandler
-        Dim j As Short
         Dim i As Short
         Dim k As Double
 
@@ -365,21 +363,21 @@ ErrorHandler:
         If k >= Val("7.96") Then
             rtbScanResDel.Text = "8"
         Else
-            rtbScanResDel.Text = CDbl(Math.Round(RadioData.ScanInfo.ResDel / 32, 2))
+            rtbScanResDel.Text = Math.Round(RadioData.ScanInfo.ResDel / 32, 2)
         End If
         rtbScanResDel.SelectionAlignment = HorizontalAlignment.Center
         k = RadioData.ScanInfo.PrioScanLookTime / 32
         If k >= Val("7.96") Then
             rtbScan_2.Text = "8"
         Else
-            rtbScan_2.Text = CDbl(Math.Round(RadioData.ScanInfo.PrioScanLookTime / 32, 2)).ToString()
+            rtbScan_2.Text = Math.Round(RadioData.ScanInfo.PrioScanLookTime / 32, 2).ToString()
         End If
         rtbScan_2.SelectionAlignment = HorizontalAlignment.Center
         k = RadioData.ScanInfo.ResDelAftTx / 32
         If k >= Val("7.96") Then
             rtbResDelAftTx.Text = "8.00"
         Else
-            rtbResDelAftTx.Text = CDbl(Math.Round(RadioData.ScanInfo.ResDelAftTx / 32, 2)).ToString()
+            rtbResDelAftTx.Text = Math.Round(RadioData.ScanInfo.ResDelAftTx / 32, 2).ToString()
         End If
         rtbResDelAftTx.SelectionAlignment = HorizontalAlignment.Center
 

@@ -124,10 +124,8 @@ Partial Public Class frmMain
     ''' filled, and is cleared before returning.
     ''' </summary>
     Private Function LoadPowerData() As Boolean
-        Dim fltMaxPower As Single
         Dim LoadPowerDataRet As Boolean = False
         loading = True
-        fltMaxPower = IIf(VHFmodel, 4800, 3200)
         _cmdSave_5.Enabled = False
         cmdCancel_5.Enabled = False
         _cmdTune_5.Enabled = True

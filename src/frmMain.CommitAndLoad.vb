@@ -93,7 +93,7 @@ Partial Public Class frmMain
                                                 _hsbAdjust_5.Minimum
                 ' The power field is rewritten so the text matches the slider value that is about
                 ' to be sent.
-                Select Case CByte(NowTuning)
+                Select Case NowTuning
                     Case 20
                         rtbLowPwr.Text = Str(_hsbAdjust_5.Value)
                         rtbLowPwr.SelectionAlignment = HorizontalAlignment.Center
@@ -170,11 +170,10 @@ Partial Public Class frmMain
 
         Dim TempVal16 As Short
 
-        Dim ValueToSend As Byte
 
         ' An out-of-range entry in the field being tuned is put back to the value it had when
         ' tuning began, before any of the conversions below.
-        Select Case CByte(NowTuning)
+        Select Case NowTuning
             Case 32
 
                 If Range.CompareMinMaxRTB(rtbSidetoneLvl) = False Then
@@ -534,7 +533,6 @@ Partial Public Class frmMain
         Dim ChanStrings As New ArrayList
         Dim ChanIndex As Short
         Dim Chan As Integer
-        Dim jj As Integer
         Dim CurrentRow As Integer
         Dim x As Integer
 
@@ -565,7 +563,6 @@ Partial Public Class frmMain
         rtbNumPosns.SelectionAlignment = HorizontalAlignment.Center
 
 
-        jj = RadioData.UserPrefs.ChnlLim
         ' x counts the rows inserted so far, and every row index after an insert is offset by it.
         x = 0
         For Chan = 0 To Globals.MaxChans - 1

@@ -118,11 +118,9 @@ Partial Public Class frmMain
 #Region "Hex Converter"
 
     Public Function Conv2ToneFreq(Tone As Single) As String
-        Dim junk As Double
         ' Truncates rather than rounds to one decimal. Tone 26000 gives 3000000 / 26000 = 115.38,
         ' which is shown as 115.3.
-        junk = (Math.Truncate(3000000 / Tone * 10)) / 10
-        Return (junk.ToString)
+        Return ((Math.Truncate(3000000 / Tone * 10)) / 10).ToString
     End Function
 
     Public Function Conv2ToneDuration(Duration As Single) As String
@@ -233,12 +231,10 @@ Partial Public Class frmMain
         Dim ActiveCntl As Control
         If mradioTerminal.Checked Then SerialPort1_DataReceived(sender, Nothing)
         ActiveCntl = ActiveControl
-        Dim svName As String
         Try
             ' ActiveControl can be Nothing. The exception is swallowed and the label keeps its
             ' last text.
-            svName = ActiveCntl.Name
-            Label1.Text = svName
+            Label1.Text = ActiveCntl.Name
         Catch ex As Exception
 
         End Try

@@ -1,8 +1,6 @@
 Option Strict Off
 
 Imports TORVEVAN.DiskLayer
-Imports TORVEVAN.my_WMI
-Imports TORVEVAN.PCPS
 Imports TORVEVAN.Comm
 Imports System.IO.Ports
 Imports Microsoft.VisualBasic.Interaction
@@ -266,12 +264,8 @@ Partial Public Class frmMain
 
         With RadioData
 
-            Dim OK As Boolean
-
             'Try the start up path where the execcutable should be first
-            OK = DiskLayer.readData(RadioData, System.Windows.Forms.Application.StartupPath & "\" & RTrim(RadioList(SearchResult).DefNamePref) & "_default.rdf")
-
-            If (OK = False) Then
+            If (DiskLayer.readData(RadioData, System.Windows.Forms.Application.StartupPath & "\" & RTrim(RadioList(SearchResult).DefNamePref) & "_default.rdf") = False) Then
                 Return False
             End If
 

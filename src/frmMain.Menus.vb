@@ -150,10 +150,8 @@ Partial Public Class frmMain
         Dim MapId As Integer
         Dim ReadPro As Boolean
         Dim FileNum As Integer
-        Dim FreqFwVer As Single
         Select Case eventSender.name
             Case "mradioProgram"
-                FreqFwVer = fwrev
                 DisableMenus()
                 ' The form contents are committed before any radio traffic, so programming writes
                 ' what is on screen. If that fails, the menus are re-enabled and nothing is sent.

@@ -101,7 +101,6 @@ Partial Public Class frmMain
         End If
     End Sub
     Function CommitMainFormData() As Boolean
-        Dim i As Byte = 0
 
         ' Only trailing spaces are removed.
         RadioData.UserPrefs.EECust = RTrim(txtCustID.Text)
@@ -409,7 +408,6 @@ Partial Public Class frmMain
     End Sub
     Private Sub dgvChannel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvChannel.KeyDown
 
-        Dim i As Integer
 
         If e.KeyCode = Keys.Enter Then
 
@@ -472,7 +470,6 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub dgvChannel_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvChannel.DoubleClick
-        Dim i As Integer
         ' This uses the same header-to-Index mapping as the Enter key.
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then
             Index = 10

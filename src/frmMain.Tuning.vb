@@ -1,5 +1,3 @@
-Imports TORVEVAN.MotorolaCommand
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,4 @@
 Imports VB = Microsoft.VisualBasic ' .NET namespace conflict resolution
-Imports TORVEVAN_Common.Motorola
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmMain

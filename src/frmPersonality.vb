@@ -308,7 +308,6 @@ Commit_Error:
     End Sub
     Private Sub frmPersonality_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' F1 opens the main form's help.
         If KeyCode = System.Windows.Forms.Keys.F1 Then
             'Call up on line help
