@@ -257,7 +257,7 @@ BadFware:
             Exit Function
         End If
         Select Case mem_map_id
-            Case 42
+            Case JBSPBSV3701
                 Select Case addr
 
                     Case 0, 3, 13, 16, 18 To 31, 132 To 151, 201 To 207, 208 To 211, 227 To 359, 711 To 719, 832, 834 To 959, 1023
@@ -325,7 +325,7 @@ ClosePort:
         InBuftoRadioData = False
         ' now copy in data
         ' user preferences
-        RadioData.UserPrefs.EFlag1 = inbuf(1)
+        RadioData.UserPrefs.EFlag1 = inbuf(EE_EFlag1)
         RadioData.UserPrefs.CALLTONELevel = CBool(IIf(CBool(RadioData.UserPrefs.EFlag1 And &H1), True, False))
         RadioData.UserPrefs.ITOFB = CBool(IIf(CBool(RadioData.UserPrefs.EFlag1 And &H2), True, False))
         RadioData.UserPrefs.ResetToneEn = CBool(IIf(CBool(RadioData.UserPrefs.EFlag1 And &H4), True, False))
@@ -340,7 +340,7 @@ ClosePort:
             RadioData.UserPrefs.CallToneTyp = 0
         End If
 
-        RadioData.UserPrefs.EFlag2 = inbuf(2)
+        RadioData.UserPrefs.EFlag2 = inbuf(EE_EFlag2)
         RadioData.UserPrefs.CBVFB = CBool(IIf(CBool(RadioData.UserPrefs.EFlag2 And &H1), True, False))
         RadioData.UserPrefs.CHAN1 = CBool(IIf(CBool(RadioData.UserPrefs.EFlag2 And &H2), True, False))
         RadioData.UserPrefs.WALERTB = CBool(IIf(CBool(RadioData.UserPrefs.EFlag2 And &H4), True, False))
@@ -348,37 +348,37 @@ ClosePort:
         RadioData.UserPrefs.WCHANENB = CBool(IIf(CBool(RadioData.UserPrefs.EFlag2 And &H10), True, False))
         RadioData.UserPrefs.WXSCAN = CBool(IIf(CBool(RadioData.UserPrefs.EFlag2 And &H20), True, False))
 
-        If (inbuf(4) < 1) Or (inbuf(4) > 5) Then
+        If (inbuf(EE_ZButton) < 1) Or (inbuf(EE_ZButton) > 5) Then
             MsgBox("Z Button Function is out of range. Z Button is being set to default.", vbOKOnly, "Z Button Error!")
             If VHFmodel Then
-                inbuf(4) = 2
+                inbuf(EE_ZButton) = 2
             Else
-                inbuf(4) = 1
+                inbuf(EE_ZButton) = 1
             End If
         End If
-        RadioData.UserPrefs.Zbutton = inbuf(4)
-        RadioData.UserPrefs.WXCHAN = inbuf(5)
-        RadioData.UserPrefs.ChnlLim = inbuf(6)
-        RadioData.UserPrefs.InactivityTime = inbuf(8)
-        RadioData.UserPrefs.ResetTime = inbuf(9)
-        RadioData.UserPrefs.TurnOffToneDel = inbuf(10)
-        RadioData.UserPrefs.EETot = inbuf(11)
-        If inbuf(14) > 9 Then
+        RadioData.UserPrefs.Zbutton = inbuf(EE_ZButton)
+        RadioData.UserPrefs.WXCHAN = inbuf(EE_WeatherCh)
+        RadioData.UserPrefs.ChnlLim = inbuf(EE_MaxChans)
+        RadioData.UserPrefs.InactivityTime = inbuf(EE_InactivityTime)
+        RadioData.UserPrefs.ResetTime = inbuf(EE_ResetTime)
+        RadioData.UserPrefs.TurnOffToneDel = inbuf(EE_TurnOffToneDel)
+        RadioData.UserPrefs.EETot = inbuf(EE_EETot)
+        If inbuf(EE_ProgVol) > 9 Then
             MsgBox("The Turn On Volume is out of range. The volume is being set to 2", vbOKOnly, "Turn On Volume Error")
-            inbuf(14) = 2
+            inbuf(EE_ProgVol) = 2
         End If
-        RadioData.UserPrefs.ProgVol = inbuf(14)
-        If inbuf(15) > 15 Then
+        RadioData.UserPrefs.ProgVol = inbuf(EE_ProgVol)
+        If inbuf(EE_BeepVol) > 15 Then
             MsgBox("The Constant Beep Volume is out of range. The volume is being set to 2", vbOKOnly, "Constant Beep Volume Error")
-            inbuf(15) = 2
+            inbuf(EE_BeepVol) = 2
         End If
-        RadioData.UserPrefs.BeepVol = inbuf(15)
-        RadioData.UserPrefs.CALLTONEDuration = inbuf(17)
+        RadioData.UserPrefs.BeepVol = inbuf(EE_BeepVol)
+        RadioData.UserPrefs.CALLTONEDuration = inbuf(EE_CallToneDuration)
 
         ' read customize location
 
         RadioData.UserPrefs.EECust = ""
-        For k = 152 To 186
+        For k = EE_EECust To 186
             If inbuf(k) <> 0 Then
                 RadioData.UserPrefs.EECust = RadioData.UserPrefs.EECust & Chr(inbuf(k))
             End If
@@ -386,19 +386,19 @@ ClosePort:
 
         ' scan parameters
         ' 213 thru 222 Priority Scan List
-        RadioData.ScanInfo.ListLen = inbuf(212) Mod 11
+        RadioData.ScanInfo.ListLen = inbuf(EE_ScanListLen) Mod 11
         For k = 0 To RadioData.ScanInfo.ListLen - 1
-            RadioData.ScanInfo.List(k) = inbuf(213 + k)
+            RadioData.ScanInfo.List(k) = inbuf(EE_ScanList + k)
         Next
         ' 223 Resume Delay
-        RadioData.ScanInfo.ResDel = inbuf(223)
+        RadioData.ScanInfo.ResDel = inbuf(EE_Scan_ResDel)
         ' 224 Priority Time
-        RadioData.ScanInfo.PrioScanLookTime = inbuf(224)
+        RadioData.ScanInfo.PrioScanLookTime = inbuf(EE_Scan_PrioScanLookTime)
         ' 225 Resume Delay After Tx
-        RadioData.ScanInfo.ResDelAftTx = inbuf(225)
+        RadioData.ScanInfo.ResDelAftTx = inbuf(EE_Scan_ResDelAftTx)
 
         ' 226 Scan Flag
-        RadioData.ScanInfo.Scan_Flag = inbuf(226)
+        RadioData.ScanInfo.Scan_Flag = inbuf(EE_Scan_Flag)
         RadioData.ScanInfo.LastActChnBep = CBool(IIf(CBool(RadioData.ScanInfo.Scan_Flag And &H4), True, False))
         RadioData.ScanInfo.PrioScanEna = CBool(IIf(CBool(RadioData.ScanInfo.Scan_Flag And &H8), True, False))
         RadioData.ScanInfo.JumpToPrioPtt = CBool(IIf(CBool(RadioData.ScanInfo.Scan_Flag And &H10), True, False))
@@ -406,23 +406,23 @@ ClosePort:
         RadioData.ScanInfo.PrioBeeps = CBool(IIf(CBool(RadioData.ScanInfo.Scan_Flag And &H40), True, False))
 
         ' read only data
-        RadioData.ReadOnlys.EERADMOD = inbuf(896)
+        RadioData.ReadOnlys.EERADMOD = inbuf(EE_EERADMOD)
 
-        RadioData.ReadOnlys.ALGNFREQ = inbuf(921) * 256 + inbuf(922)
-        RadioData.ReadOnlys.FCC_ID = formattedHex(inbuf(900), 2)
+        RadioData.ReadOnlys.ALGNFREQ = inbuf(EE_ALGNFREQ) * 256 + inbuf(EE_ALGNFREQ + 1)
+        RadioData.ReadOnlys.FCC_ID = formattedHex(inbuf(EE_FCC_ID), 2)
         For I = 901 To 907
             RadioData.ReadOnlys.FCC_ID = RadioData.ReadOnlys.FCC_ID & Chr(inbuf(I))
         Next
         RadioData.ReadOnlys.SERIALN = ""
-        For I = 907 To 916
+        For I = EE_SERIALN To 916
             RadioData.ReadOnlys.SERIALN = RadioData.ReadOnlys.SERIALN & Chr(inbuf(I))
         Next
-        RadioData.ReadOnlys.RADFRQL = inbuf(917) * 256 + inbuf(918)
-        RadioData.ReadOnlys.RADFRQH = inbuf(919) * 256 + inbuf(920)
+        RadioData.ReadOnlys.RADFRQL = inbuf(EE_RADFRQL) * 256 + inbuf(EE_RADFRQL + 1)
+        RadioData.ReadOnlys.RADFRQH = inbuf(EE_RADFRQH) * 256 + inbuf(EE_RADFRQH + 1)
 
         RadioData.Hidden.FINGER = ""
         For I = 0 To 2
-            If Chr(inbuf(196 + I)) <> " " Then RadioData.Hidden.FINGER = RadioData.Hidden.FINGER & Chr(inbuf(196 + I))
+            If Chr(inbuf(EE_FINGER + I)) <> " " Then RadioData.Hidden.FINGER = RadioData.Hidden.FINGER & Chr(inbuf(EE_FINGER + I))
         Next
 
         RadioData.Hidden.EEDLFW = inbuf(199) * 256 + inbuf(200)
@@ -440,7 +440,7 @@ ClosePort:
         ' extract the ten 10-byte conventional channels
         For I = 0 To 9
             For K = 0 To 9
-                RadioData.ChanStruct(I, K) = inbuf(32 + I * 10 + K)
+                RadioData.ChanStruct(I, K) = inbuf(EE_ChanStruct + I * 10 + K)
             Next
         Next
 
@@ -449,7 +449,7 @@ ClosePort:
         For ii = 0 To 9
             RadioData.DecodeInfo(ii).InbandDecodeMode = RadioData.ChanStruct(ii, 4) And &H30
             If (RadioData.DecodeInfo(ii).InbandDecodeMode = &H20) Or (RadioData.DecodeInfo(ii).InbandDecodeMode = &H30) Then
-                j = 461 + ii * 25
+                j = EE_InbandDecode + ii * 25
                 RadioData.DecodeInfo(ii).DTMFSellDecode_NumDigits = inbuf(j)
                 If RadioData.DecodeInfo(ii).DTMFSellDecode_NumDigits > 7 Then
                     inbuf(j) = 0
@@ -492,7 +492,7 @@ ClosePort:
                 RadioData.DecodeInfo(ii).ToneAll = &H18B6
                 RadioData.DecodeInfo(ii).DurationAll = CByte(64)
             Else
-                j = 461 + ii * 25
+                j = EE_InbandDecode + ii * 25
                 k = inbuf(j + 1)    ' decode table number
                 If k <> 0 And k <= 9 Then
                     RadioData.DecodeInfo(ii).DecodeTableNumber = k
@@ -517,7 +517,7 @@ ClosePort:
 
             ' validate bad formats
             RadioData.EncodeInfo(ii).InbandEncodeMode = RadioData.ChanStruct(ii, 6) And &H30
-            j = 720 + ii * 8
+            j = EE_ANI + ii * 8
             If fwrev >= 37.06 Then
                 RadioData.EncodeInfo(ii).DTMF_Sel_NumDigits = inbuf(j)
                 If RadioData.EncodeInfo(ii).DTMF_Sel_NumDigits > 9 Then    ' digit 8 and 9 (index 7, 8) are hold over from the 37.05! version
@@ -531,8 +531,8 @@ ClosePort:
                         RadioData.EncodeInfo(ii).DTMFSellData(k) = inbuf(j + k + 1)
                     Next
                     ' digit 8 and 9 are in locations 360-379
-                    RadioData.EncodeInfo(ii).DTMFSellData(k) = inbuf(ii * 2 + 360)
-                    RadioData.EncodeInfo(ii).DTMFSellData(k + 1) = inbuf(ii * 2 + 360 + 1)
+                    RadioData.EncodeInfo(ii).DTMFSellData(k) = inbuf(ii * 2 + EE_ANI_Extended)
+                    RadioData.EncodeInfo(ii).DTMFSellData(k + 1) = inbuf(ii * 2 + EE_ANI_Extended + 1)
                 Else
                     For k = 0 To RadioData.EncodeInfo(ii).DTMF_Sel_NumDigits - 1
                         RadioData.EncodeInfo(ii).DTMFSellData(k) = inbuf(j + k + 1)
@@ -551,12 +551,12 @@ ClosePort:
                 Next
             End If
 
-            j = 381 + ii * 7
+            j = EE_2ToneANI + ii * 7
             RadioData.EncodeInfo(ii).Tone1 = inbuf(j + 1) * 256 + inbuf(j + 2)
             RadioData.EncodeInfo(ii).Duration1 = inbuf(j + 3)
             RadioData.EncodeInfo(ii).Tone2 = inbuf(j + 4) * 256 + inbuf(j + 5)
             RadioData.EncodeInfo(ii).Duration2 = inbuf(j + 6)
-            RadioData.EncodeInfo(ii).TwoToneTable = inbuf(ii + 451)
+            RadioData.EncodeInfo(ii).TwoToneTable = inbuf(ii + EE_2ToneANI_Table)
 
         Next
 
@@ -564,14 +564,14 @@ ClosePort:
 
         ' now copy off released data information, for good measure
 
-        RadioData.UserPrefs.SidetoneVolume = inbuf(833)
+        RadioData.UserPrefs.SidetoneVolume = inbuf(EE_SidetoneVolume)
 
-        RadioData.UserPrefs.DtmfDel = inbuf(861)
-        RadioData.UserPrefs.DtmfOn = inbuf(862)
-        RadioData.UserPrefs.DtmfOff = inbuf(863)
+        RadioData.UserPrefs.DtmfDel = inbuf(EE_DtmfDel)
+        RadioData.UserPrefs.DtmfOn = inbuf(EE_DtmfOn)
+        RadioData.UserPrefs.DtmfOff = inbuf(EE_DtmfOff)
 
         ' copy two-tone memory into radio format
-        j = 960
+        j = EE_TwoToneTable
         IsBadTone = False
         For ii = 0 To 8
             I = j + ii * 7
@@ -608,14 +608,14 @@ ClosePort:
         End If
 
         ' ID code is in the radio to be transmitted when leaving programming mode
-        RadioData.IDCodeTable.IDDelay = inbuf(800)
-        RadioData.IDCodeTable.IDDuration = inbuf(801)
-        j = 802
+        RadioData.IDCodeTable.IDDelay = inbuf(EE_Selcall_Start_Dly)
+        RadioData.IDCodeTable.IDDuration = inbuf(EE_Selcall_On_Time)
+        j = EE_Selcall_Freq
         For ii = 0 To 14
             I = (ii * 2) + j
             RadioData.IDCodeTable.IDCODE(ii) = inbuf(I) * 256 + inbuf(I + 1)
         Next ii
-        j = 930
+        j = EE_IDCodeTableDef
         ' default copy of the ID codes
         For ii = 0 To 14
             I = (ii * 2) + j
@@ -630,30 +630,30 @@ ClosePort:
         Dim ii As Integer
         InBuftoNXDNData = True
         On Error GoTo L0
-        RadioData.NXDNPrefs.NXDN_Flag0 = inbuf(318)
+        RadioData.NXDNPrefs.NXDN_Flag0 = inbuf(EE_NXDN_Flag0)
         RadioData.NXDNPrefs.NXDN_CD_Mode = RadioData.NXDNPrefs.NXDN_Flag0 And &H3
-        RadioData.NXDNPrefs.SUID = inbuf(319) * 256 + inbuf(320) - 32768
+        RadioData.NXDNPrefs.SUID = inbuf(EE_SUID) * 256 + inbuf(EE_SUID + 1) - 32768
 
         For ii = 0 To 0
             With RadioData.NXDNPrefs
-                If Right(formattedHex(inbuf(321 + (ii * 10)), 2), 1) <> "1" And
-                   Right(formattedHex(inbuf(321 + (ii * 10)), 2), 1) <> "2" And
-                   Right(formattedHex(inbuf(321 + (ii * 10)), 2), 1) <> "4" Then
+                If Right(formattedHex(inbuf(EE_SQ_CallType + (ii * 10)), 2), 1) <> "1" And
+                   Right(formattedHex(inbuf(EE_SQ_CallType + (ii * 10)), 2), 1) <> "2" And
+                   Right(formattedHex(inbuf(EE_SQ_CallType + (ii * 10)), 2), 1) <> "4" Then
                     .CallType(ii) = 2
                 Else
-                    .CallType(ii) = Right(formattedHex(inbuf(321 + (ii * 10)), 2), 1)
+                    .CallType(ii) = Right(formattedHex(inbuf(EE_SQ_CallType + (ii * 10)), 2), 1)
                 End If
-                If hex2num(Left(formattedHex(inbuf(321 + (ii * 10)), 2), 1)) > 3 Then
+                If hex2num(Left(formattedHex(inbuf(EE_SQ_CallType + (ii * 10)), 2), 1)) > 3 Then
                     .SQType(ii) = 0
                 Else
-                    .SQType(ii) = Left(formattedHex(inbuf(321 + (ii * 10)), 2), 1)
+                    .SQType(ii) = Left(formattedHex(inbuf(EE_SQ_CallType + (ii * 10)), 2), 1)
                 End If
-                .RXRAN(ii) = CInt(inbuf(322 + (ii * 10)))
-                .TXRAN(ii) = CInt(inbuf(323 + (ii * 13)))
-                .RXGroupVoice(ii) = inbuf(324 + (ii * 10)) * 256 + inbuf(325 + (ii * 10)) - 32768
-                .DigitalPrimary(ii) = inbuf(326 + (ii * 10)) * 256 + inbuf(327 + (ii * 10)) - 32768
-                .DigitalSecondary(ii) = inbuf(328 + (ii * 10)) * 256 + inbuf(329 + (ii * 10)) - 32768
-                .DestID(ii) = inbuf(330 + (ii * 10)) * 256 + inbuf(331 + (ii * 10)) - 32768
+                .RXRAN(ii) = CInt(inbuf(EE_RXRAN + (ii * 10)))
+                .TXRAN(ii) = CInt(inbuf(EE_TXRAN + (ii * 13)))
+                .RXGroupVoice(ii) = inbuf(EE_RXGroupVoice + (ii * 10)) * 256 + inbuf(EE_RXGroupVoice + 1 + (ii * 10)) - 32768
+                .DigitalPrimary(ii) = inbuf(EE_DigitalPrimary + (ii * 10)) * 256 + inbuf(EE_DigitalPrimary + 1 + (ii * 10)) - 32768
+                .DigitalSecondary(ii) = inbuf(EE_DigitalSecondary + (ii * 10)) * 256 + inbuf(EE_DigitalSecondary + 1 + (ii * 10)) - 32768
+                .DestID(ii) = inbuf(EE_DestID + (ii * 10)) * 256 + inbuf(EE_DestID + 1 + (ii * 10)) - 32768
             End With
         Next
         On Error GoTo 0
@@ -688,46 +688,46 @@ L0:
 
 
         ' next concatenate the preferences flags as necessary.
-        outBuf(1) = 0
-        If RadioData.UserPrefs.CALLTONELevel Then outBuf(1) = outBuf(1) Or CShort(&H1)
-        If RadioData.UserPrefs.ITOFB Then outBuf(1) = outBuf(1) Or CShort(&H2)
-        If RadioData.UserPrefs.ResetToneEn Then outBuf(1) = outBuf(1) Or CShort(&H4)
-        If RadioData.UserPrefs.FixSidetoneVol Then outBuf(1) = outBuf(1) Or CShort(&H8)
-        If RadioData.UserPrefs.PTTProgEn Then outBuf(1) = outBuf(1) Or CShort(&H10)
-        If RadioData.UserPrefs.CallToneTyp = 1 Then outBuf(1) = outBuf(1) Or CShort(&H20)
-        If RadioData.UserPrefs.CallToneTyp = 2 Then outBuf(1) = outBuf(1) Or CShort(&H40)
-        If RadioData.UserPrefs.ManagerLO Then outBuf(1) = outBuf(1) Or CShort(&H80)
+        outBuf(EE_EFlag1) = 0
+        If RadioData.UserPrefs.CALLTONELevel Then outBuf(EE_EFlag1) = outBuf(EE_EFlag1) Or CShort(&H1)
+        If RadioData.UserPrefs.ITOFB Then outBuf(EE_EFlag1) = outBuf(EE_EFlag1) Or CShort(&H2)
+        If RadioData.UserPrefs.ResetToneEn Then outBuf(EE_EFlag1) = outBuf(EE_EFlag1) Or CShort(&H4)
+        If RadioData.UserPrefs.FixSidetoneVol Then outBuf(EE_EFlag1) = outBuf(EE_EFlag1) Or CShort(&H8)
+        If RadioData.UserPrefs.PTTProgEn Then outBuf(EE_EFlag1) = outBuf(EE_EFlag1) Or CShort(&H10)
+        If RadioData.UserPrefs.CallToneTyp = 1 Then outBuf(EE_EFlag1) = outBuf(EE_EFlag1) Or CShort(&H20)
+        If RadioData.UserPrefs.CallToneTyp = 2 Then outBuf(EE_EFlag1) = outBuf(EE_EFlag1) Or CShort(&H40)
+        If RadioData.UserPrefs.ManagerLO Then outBuf(EE_EFlag1) = outBuf(EE_EFlag1) Or CShort(&H80)
 
 
-        outBuf(2) = 0
-        If RadioData.UserPrefs.CBVFB Then outBuf(2) = outBuf(2) Or CShort(&H1)
-        If RadioData.UserPrefs.CHAN1 Then outBuf(2) = outBuf(2) Or CShort(&H2)
-        If RadioData.UserPrefs.WALERTB Then outBuf(2) = outBuf(2) Or CShort(&H4)
-        If RadioData.UserPrefs.CSCANENB Then outBuf(2) = outBuf(2) Or CShort(&H8)
-        If RadioData.UserPrefs.WCHANENB Then outBuf(2) = outBuf(2) Or CShort(&H10)
-        If RadioData.UserPrefs.WXSCAN Then outBuf(2) = outBuf(2) Or CShort(&H20)
+        outBuf(EE_EFlag2) = 0
+        If RadioData.UserPrefs.CBVFB Then outBuf(EE_EFlag2) = outBuf(EE_EFlag2) Or CShort(&H1)
+        If RadioData.UserPrefs.CHAN1 Then outBuf(EE_EFlag2) = outBuf(EE_EFlag2) Or CShort(&H2)
+        If RadioData.UserPrefs.WALERTB Then outBuf(EE_EFlag2) = outBuf(EE_EFlag2) Or CShort(&H4)
+        If RadioData.UserPrefs.CSCANENB Then outBuf(EE_EFlag2) = outBuf(EE_EFlag2) Or CShort(&H8)
+        If RadioData.UserPrefs.WCHANENB Then outBuf(EE_EFlag2) = outBuf(EE_EFlag2) Or CShort(&H10)
+        If RadioData.UserPrefs.WXSCAN Then outBuf(EE_EFlag2) = outBuf(EE_EFlag2) Or CShort(&H20)
 
-        outBuf(4) = RadioData.UserPrefs.Zbutton
-        outBuf(5) = RadioData.UserPrefs.WXCHAN
-        outBuf(6) = RadioData.UserPrefs.ChnlLim
-        outBuf(8) = RadioData.UserPrefs.InactivityTime
-        outBuf(9) = RadioData.UserPrefs.ResetTime
-        outBuf(10) = RadioData.UserPrefs.TurnOffToneDel
-        outBuf(11) = RadioData.UserPrefs.EETot
-        outBuf(14) = RadioData.UserPrefs.ProgVol
-        outBuf(15) = RadioData.UserPrefs.BeepVol
-        outBuf(17) = RadioData.UserPrefs.CALLTONEDuration
+        outBuf(EE_ZButton) = RadioData.UserPrefs.Zbutton
+        outBuf(EE_WeatherCh) = RadioData.UserPrefs.WXCHAN
+        outBuf(EE_MaxChans) = RadioData.UserPrefs.ChnlLim
+        outBuf(EE_InactivityTime) = RadioData.UserPrefs.InactivityTime
+        outBuf(EE_ResetTime) = RadioData.UserPrefs.ResetTime
+        outBuf(EE_TurnOffToneDel) = RadioData.UserPrefs.TurnOffToneDel
+        outBuf(EE_EETot) = RadioData.UserPrefs.EETot
+        outBuf(EE_ProgVol) = RadioData.UserPrefs.ProgVol
+        outBuf(EE_BeepVol) = RadioData.UserPrefs.BeepVol
+        outBuf(EE_CallToneDuration) = RadioData.UserPrefs.CALLTONEDuration
 
         ' set the ten 10-byte conventional channels
         For ctr = 0 To 9
             For kk = 0 To 9
-                outBuf(32 + (ctr * 10) + kk) = RadioData.ChanStruct(ctr, kk)
+                outBuf(EE_ChanStruct + (ctr * 10) + kk) = RadioData.ChanStruct(ctr, kk)
             Next
         Next
 
         ' Set DecodeTable
         For ctr = 0 To 9
-            addr = 461 + ctr * 25
+            addr = EE_InbandDecode + ctr * 25
             If (RadioData.DecodeInfo(ctr).InbandDecodeMode = &H20) Or (RadioData.DecodeInfo(ctr).InbandDecodeMode = &H30) Then
                 outBuf(addr) = RadioData.DecodeInfo(ctr).DTMFSellDecode_NumDigits
                 For kk = 0 To 6
@@ -776,15 +776,15 @@ L0:
             End If
 
             'Set EncodeTable
-            addr = 720 + ctr * 8
+            addr = EE_ANI + ctr * 8
             outBuf(addr) = RadioData.EncodeInfo(ctr).DTMF_Sel_NumDigits
             If fwrev >= 37.06 Then
                 If RadioData.EncodeInfo(ctr).DTMF_Sel_NumDigits > 7 Then
                     For kk = 0 To 6
                         outBuf(kk + 1 + addr) = RadioData.EncodeInfo(ctr).DTMFSellData(kk)
                     Next
-                    outBuf(ctr * 2 + 360) = RadioData.EncodeInfo(ctr).DTMFSellData(kk)
-                    outBuf(ctr * 2 + 360 + 1) = RadioData.EncodeInfo(ctr).DTMFSellData(kk + 1)
+                    outBuf(ctr * 2 + EE_ANI_Extended) = RadioData.EncodeInfo(ctr).DTMFSellData(kk)
+                    outBuf(ctr * 2 + EE_ANI_Extended + 1) = RadioData.EncodeInfo(ctr).DTMFSellData(kk + 1)
                 Else
                     For kk = 0 To RadioData.EncodeInfo(ctr).DTMF_Sel_NumDigits
                         outBuf(kk + 1 + addr) = RadioData.EncodeInfo(ctr).DTMFSellData(kk)
@@ -796,7 +796,7 @@ L0:
                 Next
             End If
 
-            addr = 381 + ctr * 7
+            addr = EE_2ToneANI + ctr * 7
             outBuf(addr) = 0
             outBuf(addr + 1) = RadioData.EncodeInfo(ctr).Tone1 \ 256
             outBuf(addr + 2) = RadioData.EncodeInfo(ctr).Tone1 Mod 256
@@ -804,59 +804,59 @@ L0:
             outBuf(addr + 4) = RadioData.EncodeInfo(ctr).Tone2 \ 256
             outBuf(addr + 5) = RadioData.EncodeInfo(ctr).Tone2 Mod 256
             outBuf(addr + 6) = RadioData.EncodeInfo(ctr).Duration2
-            outBuf(ctr + 451) = RadioData.EncodeInfo(ctr).TwoToneTable
+            outBuf(ctr + EE_2ToneANI_Table) = RadioData.EncodeInfo(ctr).TwoToneTable
 
         Next ctr
 
         For ctr = 0 To 34
             If ctr + 1 <= Len(RadioData.UserPrefs.EECust) And Len(RadioData.UserPrefs.EECust) <> 0 Then
-                outBuf(152 + ctr) = Asc(Mid(RadioData.UserPrefs.EECust, ctr + 1, 1))
+                outBuf(EE_EECust + ctr) = Asc(Mid(RadioData.UserPrefs.EECust, ctr + 1, 1))
             Else
-                outBuf(152 + ctr) = &H0
+                outBuf(EE_EECust + ctr) = &H0
             End If
         Next
 
-        outBuf(196) = Asc(Mid(RadioData.Hidden.FINGER & "   ", 1, 1))
-        outBuf(197) = Asc(Mid(RadioData.Hidden.FINGER & "   ", 2, 1))
-        outBuf(198) = Asc(Mid(RadioData.Hidden.FINGER & "   ", 3, 1))
+        outBuf(EE_FINGER) = Asc(Mid(RadioData.Hidden.FINGER & "   ", 1, 1))
+        outBuf(EE_FINGER + 1) = Asc(Mid(RadioData.Hidden.FINGER & "   ", 2, 1))
+        outBuf(EE_FINGER + 2) = Asc(Mid(RadioData.Hidden.FINGER & "   ", 3, 1))
 
         ' Sidetone
-        outBuf(833) = RadioData.UserPrefs.SidetoneVolume
+        outBuf(EE_SidetoneVolume) = RadioData.UserPrefs.SidetoneVolume
 
         jj = RadioData.UserPrefs.DtmfDel
-        outBuf(861) = jj
+        outBuf(EE_DtmfDel) = jj
         jj = RadioData.UserPrefs.DtmfOn
-        outBuf(862) = jj
+        outBuf(EE_DtmfOn) = jj
         jj = RadioData.UserPrefs.DtmfOff
-        outBuf(863) = jj
+        outBuf(EE_DtmfOff) = jj
 
-        outBuf(212) = RadioData.ScanInfo.ListLen
+        outBuf(EE_ScanListLen) = RadioData.ScanInfo.ListLen
         For I = 0 To RadioData.ScanInfo.ListLen - 1
-            outBuf(I + 213) = RadioData.ScanInfo.List(I)
+            outBuf(I + EE_ScanList) = RadioData.ScanInfo.List(I)
         Next
 
-        outBuf(223) = RadioData.ScanInfo.ResDel
-        outBuf(225) = RadioData.ScanInfo.ResDelAftTx
-        outBuf(224) = RadioData.ScanInfo.PrioScanLookTime
-        outBuf(226) = 0
-        If RadioData.ScanInfo.LastActChnBep Then outBuf(226) = outBuf(226) Or CShort(&H4)
-        If RadioData.ScanInfo.PrioScanEna Then outBuf(226) = outBuf(226) Or CShort(&H8)
-        If RadioData.ScanInfo.JumpToPrioPtt Then outBuf(226) = outBuf(226) Or CShort(&H10)
-        If RadioData.ScanInfo.ChanLockout Then outBuf(226) = outBuf(226) Or CShort(&H20)
-        If RadioData.ScanInfo.PrioBeeps Then outBuf(226) = outBuf(226) Or CShort(&H40)
+        outBuf(EE_Scan_ResDel) = RadioData.ScanInfo.ResDel
+        outBuf(EE_Scan_ResDelAftTx) = RadioData.ScanInfo.ResDelAftTx
+        outBuf(EE_Scan_PrioScanLookTime) = RadioData.ScanInfo.PrioScanLookTime
+        outBuf(EE_Scan_Flag) = 0
+        If RadioData.ScanInfo.LastActChnBep Then outBuf(EE_Scan_Flag) = outBuf(EE_Scan_Flag) Or CShort(&H4)
+        If RadioData.ScanInfo.PrioScanEna Then outBuf(EE_Scan_Flag) = outBuf(EE_Scan_Flag) Or CShort(&H8)
+        If RadioData.ScanInfo.JumpToPrioPtt Then outBuf(EE_Scan_Flag) = outBuf(EE_Scan_Flag) Or CShort(&H10)
+        If RadioData.ScanInfo.ChanLockout Then outBuf(EE_Scan_Flag) = outBuf(EE_Scan_Flag) Or CShort(&H20)
+        If RadioData.ScanInfo.PrioBeeps Then outBuf(EE_Scan_Flag) = outBuf(EE_Scan_Flag) Or CShort(&H40)
 
         ' ID Code is in the radio to be transmitted when leaving programming mode
         ' Then the ID Delay is a sitting parameter
-        outBuf(800) = RadioData.IDCodeTable.IDDelay
-        outBuf(801) = RadioData.IDCodeTable.IDDuration
-        addr = 802
+        outBuf(EE_Selcall_Start_Dly) = RadioData.IDCodeTable.IDDelay
+        outBuf(EE_Selcall_On_Time) = RadioData.IDCodeTable.IDDuration
+        addr = EE_Selcall_Freq
         For jj = 0 To 14
             outBuf(addr + jj * 2) = RadioData.IDCodeTable.IDCODE(jj) \ 256
             outBuf(addr + jj * 2 + 1) = RadioData.IDCodeTable.IDCODE(jj) Mod 256
         Next
 
         ' Copy data back into EEprom for 2-tone memory
-        addr = 960
+        addr = EE_TwoToneTable
         For ctr = 0 To 8
             ii = addr + ctr * 7
             outBuf(ii) = 0
@@ -903,22 +903,22 @@ L0:
     Public Function NXDNDataToOutbuf(ByVal RadioData As Types.t_Radio) As Boolean
         Dim ii As Integer
         NXDNDataToOutbuf = True
-        outBuf(318) = 0
-        outBuf(318) = outBuf(318) Or RadioData.NXDNPrefs.NXDN_CD_Mode
-        outBuf(319) = CByte((RadioData.NXDNPrefs.SUID + 32768) \ 256)
-        outBuf(320) = CByte((RadioData.NXDNPrefs.SUID + 32768) Mod 256)
+        outBuf(EE_NXDN_Flag0) = 0
+        outBuf(EE_NXDN_Flag0) = outBuf(EE_NXDN_Flag0) Or RadioData.NXDNPrefs.NXDN_CD_Mode
+        outBuf(EE_SUID) = CByte((RadioData.NXDNPrefs.SUID + 32768) \ 256)
+        outBuf(EE_SUID + 1) = CByte((RadioData.NXDNPrefs.SUID + 32768) Mod 256)
         For ii = 0 To 0
-            outBuf(321 + ii * 10) = hex2num(CStr(RadioData.NXDNPrefs.SQType(ii)) + CStr(RadioData.NXDNPrefs.CallType(ii)))
-            outBuf(322 + ii * 10) = CByte(RadioData.NXDNPrefs.RXRAN(ii))
-            outBuf(323 + ii * 10) = CByte(RadioData.NXDNPrefs.TXRAN(ii))
-            outBuf(324 + ii * 10) = CByte((RadioData.NXDNPrefs.RXGroupVoice(ii) + 32768) \ 256)
-            outBuf(325 + ii * 10) = CByte((RadioData.NXDNPrefs.RXGroupVoice(ii) + 32768) Mod 256)
-            outBuf(326 + ii * 10) = CByte((RadioData.NXDNPrefs.DigitalPrimary(ii) + 32768) \ 256)
-            outBuf(327 + ii * 10) = CByte((RadioData.NXDNPrefs.DigitalPrimary(ii) + 32768) Mod 256)
-            outBuf(328 + ii * 10) = CByte((RadioData.NXDNPrefs.DigitalSecondary(ii) + 32768) \ 256)
-            outBuf(329 + ii * 10) = CByte((RadioData.NXDNPrefs.DigitalSecondary(ii) + 32768) Mod 256)
-            outBuf(330 + ii * 10) = CByte((RadioData.NXDNPrefs.DestID(ii) + 32768) \ 256)
-            outBuf(331 + ii * 10) = CByte((RadioData.NXDNPrefs.DestID(ii) + 32768) Mod 256)
+            outBuf(EE_SQ_CallType + ii * 10) = hex2num(CStr(RadioData.NXDNPrefs.SQType(ii)) + CStr(RadioData.NXDNPrefs.CallType(ii)))
+            outBuf(EE_RXRAN + ii * 10) = CByte(RadioData.NXDNPrefs.RXRAN(ii))
+            outBuf(EE_TXRAN + ii * 10) = CByte(RadioData.NXDNPrefs.TXRAN(ii))
+            outBuf(EE_RXGroupVoice + ii * 10) = CByte((RadioData.NXDNPrefs.RXGroupVoice(ii) + 32768) \ 256)
+            outBuf(EE_RXGroupVoice + 1 + ii * 10) = CByte((RadioData.NXDNPrefs.RXGroupVoice(ii) + 32768) Mod 256)
+            outBuf(EE_DigitalPrimary + ii * 10) = CByte((RadioData.NXDNPrefs.DigitalPrimary(ii) + 32768) \ 256)
+            outBuf(EE_DigitalPrimary + 1 + ii * 10) = CByte((RadioData.NXDNPrefs.DigitalPrimary(ii) + 32768) Mod 256)
+            outBuf(EE_DigitalSecondary + ii * 10) = CByte((RadioData.NXDNPrefs.DigitalSecondary(ii) + 32768) \ 256)
+            outBuf(EE_DigitalSecondary + 1 + ii * 10) = CByte((RadioData.NXDNPrefs.DigitalSecondary(ii) + 32768) Mod 256)
+            outBuf(EE_DestID + ii * 10) = CByte((RadioData.NXDNPrefs.DestID(ii) + 32768) \ 256)
+            outBuf(EE_DestID + 1 + ii * 10) = CByte((RadioData.NXDNPrefs.DestID(ii) + 32768) Mod 256)
         Next
     End Function
 

@@ -132,39 +132,39 @@ Module TuningComm
         Dim i As Short
         Dim x As Types.t_Alignments
 
-        x.FREF1 = inbuf(&H340)
-        x.PWRH = inbuf(&H344)
-        x.PWRL = inbuf(&H345)
-        x.NDTMFDEV = inbuf(&H34A)
-        x.NQCDEV = inbuf(&H34B)
-        x.NVDEV = inbuf(&H34D)
-        x.NVQCDEV = inbuf(&H34E)
-        x.WDTMFDEV = inbuf(&H357)
-        x.WQCDEV = inbuf(&H358)
-        x.WVDEV = inbuf(&H359)
-        x.WVQCDEV = inbuf(&H35A)
+        x.FREF1 = inbuf(EE_RefFreq1)
+        x.PWRH = inbuf(EE_TX_High_Pwr)
+        x.PWRL = inbuf(EE_TX_Low_Pwr)
+        x.NDTMFDEV = inbuf(EE_NB_DTMF_Dev)
+        x.NQCDEV = inbuf(EE_NB_QC_Dev)
+        x.NVDEV = inbuf(EE_NB_Voice_dev)
+        x.NVQCDEV = inbuf(EE_NB_Voice_QC_dev)
+        x.WDTMFDEV = inbuf(EE_WB_DTMF_Dev)
+        x.WQCDEV = inbuf(EE_WB_QC_Dev)
+        x.WVDEV = inbuf(EE_WB_Voice_dev)
+        x.WVQCDEV = inbuf(EE_WB_Voice_QC_dev)
 
-        RadioData.UserPrefs.DtmfDel = inbuf(&H35D)
-        RadioData.UserPrefs.DtmfOn = inbuf(&H35E)
-        RadioData.UserPrefs.DtmfOff = inbuf(&H35F)
+        RadioData.UserPrefs.DtmfDel = inbuf(EE_DtmfDel)
+        RadioData.UserPrefs.DtmfOn = inbuf(EE_DtmfOn)
+        RadioData.UserPrefs.DtmfOff = inbuf(EE_DtmfOff)
 
         ' *** Here is where we pull the EE customization data out
         RadioData.UserPrefs.EECust = ""
         ' The 35 bytes 0x98-0xBA are scanned in full, and zero bytes are skipped rather than
         ' ending the text.
-        For i = &H98 To &HBA
+        For i = EE_EECust To &HBA
             If inbuf(i) <> 0 Then
                 RadioData.UserPrefs.EECust = RadioData.UserPrefs.EECust + Chr(inbuf(i))
             End If
         Next i
 
         ' *** Here is where we pull the all calibrate frequency out
-        RadioData.ReadOnlys.ALGNFREQ = inbuf(&H399) * &H100 + inbuf(&H39A)
+        RadioData.ReadOnlys.ALGNFREQ = inbuf(EE_ALGNFREQ) * &H100 + inbuf(EE_ALGNFREQ + 1)
 
         '*** Here is where we pull the Channel 12 all calibrate frequency out
         RadioData.ReadOnlys.ALGNFREQHIGH = inbuf(&H90) * &H100 + inbuf(&H91)
 
-        RadioData.UserPrefs.TwoToneEnStartDel = inbuf(&H17C)
+        RadioData.UserPrefs.TwoToneEnStartDel = inbuf(EE_TwoToneEnStartDel)
 
         Return x
     End Function
@@ -174,22 +174,22 @@ Module TuningComm
     ''' </summary>
     Public Function RestoreAlignmentsToDefaults() As Boolean
 
-        currAlignmentData.FREF1 = inbuf(&H360)
-        currAlignmentData.PWRH = inbuf(&H364)
-        currAlignmentData.PWRL = inbuf(&H365)
-        currAlignmentData.NDTMFDEV = inbuf(&H36A)
-        currAlignmentData.NQCDEV = inbuf(&H36B)
-        currAlignmentData.NVDEV = inbuf(&H36D)
-        currAlignmentData.NVQCDEV = inbuf(&H36E)
+        currAlignmentData.FREF1 = inbuf(EE_Saved_RefFreq1)
+        currAlignmentData.PWRH = inbuf(EE_Saved_TX_High_Pwr)
+        currAlignmentData.PWRL = inbuf(EE_Saved_TX_Low_Pwr)
+        currAlignmentData.NDTMFDEV = inbuf(EE_Saved_NB_DTMF_Dev)
+        currAlignmentData.NQCDEV = inbuf(EE_Saved_NB_QC_Dev)
+        currAlignmentData.NVDEV = inbuf(EE_Saved_NB_Voice_dev)
+        currAlignmentData.NVQCDEV = inbuf(EE_Saved_NB_Voice_QC_dev)
 
-        currAlignmentData.WDTMFDEV = inbuf(&H377)
-        currAlignmentData.WQCDEV = inbuf(&H378)
-        currAlignmentData.WVDEV = inbuf(&H379)
-        currAlignmentData.WVQCDEV = inbuf(&H37A)
+        currAlignmentData.WDTMFDEV = inbuf(EE_Saved_WB_DTMF_Dev)
+        currAlignmentData.WQCDEV = inbuf(EE_Saved_WB_QC_Dev)
+        currAlignmentData.WVDEV = inbuf(EE_Saved_WB_Voice_dev)
+        currAlignmentData.WVQCDEV = inbuf(EE_Saved_WB_Voice_QC_dev)
 
-        RadioData.UserPrefs.DtmfDel = inbuf(&H37D)
-        RadioData.UserPrefs.DtmfOn = inbuf(&H37E)
-        RadioData.UserPrefs.DtmfOff = inbuf(&H37F)
+        RadioData.UserPrefs.DtmfDel = inbuf(EE_Saved_DtmfDel)
+        RadioData.UserPrefs.DtmfOn = inbuf(EE_Saved_DtmfOn)
+        RadioData.UserPrefs.DtmfOff = inbuf(EE_Saved_DtmfOff)
 
         Return True
     End Function
@@ -227,14 +227,14 @@ Module TuningComm
         TuningComm.SendCommandToRadio("????", 2, Comm.Echo)
 
         ' program narrow sub-audio deviation level
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H34B, 4) & formattedHex(currAlignmentData.NQCDEV, 2) & vbCr
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_NB_QC_Dev, 4) & formattedHex(currAlignmentData.NQCDEV, 2) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
         ' program wide sub-audio and voice deviation levels
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H358, 4) & formattedHex(currAlignmentData.WQCDEV, 2) _
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_WB_QC_Dev, 4) & formattedHex(currAlignmentData.WQCDEV, 2) _
             & formattedHex(currAlignmentData.WVDEV) & formattedHex(currAlignmentData.WVQCDEV) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
         ' program narrow voice, and narrow sub-audio deviation levels
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H34D, 4) & formattedHex(currAlignmentData.NVDEV) _
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_NB_Voice_dev, 4) & formattedHex(currAlignmentData.NVDEV) _
             & formattedHex(currAlignmentData.NVQCDEV) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
 
@@ -243,7 +243,7 @@ Module TuningComm
         Dim forRadioStr As String
 
         ' Unlike the other Program routines, this one sends no "????" first.
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H340, 4) & formattedHex(currAlignmentData.FREF1) & vbCr
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_RefFreq1, 4) & formattedHex(currAlignmentData.FREF1) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
     End Sub
     Public Sub ProgramPowerData()
@@ -252,7 +252,7 @@ Module TuningComm
         TuningComm.SendCommandToRadio("????", 2, Comm.Echo)
 
         ' program power control reference
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H344, 4) & formattedHex(currAlignmentData.PWRH) _
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_TX_High_Pwr, 4) & formattedHex(currAlignmentData.PWRH) _
             & formattedHex(currAlignmentData.PWRL) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
     End Sub
@@ -271,17 +271,17 @@ Module TuningComm
         TuningComm.SendCommandToRadio("????", 2, Comm.Echo)
 
         ' program N-FM transmit audio level reference
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H34A, 4) & formattedHex(currAlignmentData.NDTMFDEV) & vbCr
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_NB_DTMF_Dev, 4) & formattedHex(currAlignmentData.NDTMFDEV) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
         ' program W-FM transmit audio level reference
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H357, 4) & formattedHex(currAlignmentData.WDTMFDEV) & vbCr
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_WB_DTMF_Dev, 4) & formattedHex(currAlignmentData.WDTMFDEV) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
         'program dtmf deviation values
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H35D, 4) & formattedHex(RadioData.UserPrefs.DtmfDel) _
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_DtmfDel, 4) & formattedHex(RadioData.UserPrefs.DtmfDel) _
             & formattedHex(RadioData.UserPrefs.DtmfOn) & formattedHex(RadioData.UserPrefs.DtmfOff) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
         'Two tone enable/disable start delay
-        forRadioStr = "*02" & TuningComm.formattedHexint(&H17C, 4) _
+        forRadioStr = "*02" & TuningComm.formattedHexint(EE_TwoToneEnStartDel, 4) _
              & formattedHex(RadioData.UserPrefs.TwoToneEnStartDel) & vbCr
         TuningComm.SendCommandToRadio(forRadioStr, 4, Comm.Echo)
     End Sub
