@@ -761,13 +761,10 @@ Module Globals
         RadioList(0).fwrev = ALLARIA147M_FWREV
         RadioList(0).DropDownPos = ALLARIA147M_DDPOS
         RadioList(0).ID_Num = ALLARIA147M
-        ' ALLARIA447DCA_GMRS_MODEL is 37, the same value as ALLARIA_PBS_37. Both SearchBy functions
-        ' compare the caller's RadioType against this 37.
-        RadioList(0).RadioType = ALLARIA447DCA_GMRS_MODEL
+        RadioList(0).RadioType = ALLARIA147M_RTYPE
         RadioList(0).ModelInfo = ALLARIA147M_MODEL
         RadioList(0).Band = VHF_BAND
-        ' EE_TurnOffToneDel is 10, so every entry gets a MaxChan of 10.
-        RadioList(0).MaxChan = EE_TurnOffToneDel
+        RadioList(0).MaxChan = 10
         RadioList(0).ProcType = KL27
         RadioList(0).Compand = NoCompand
         RadioList(0).MemMapId = JBSPBSV3701
@@ -793,10 +790,10 @@ Module Globals
         RadioList(1).fwrev = ALLARIA147MA_FWREV
         RadioList(1).DropDownPos = ALLARIA147MA_DDPOS
         RadioList(1).ID_Num = ALLARIA147MA_I
-        RadioList(1).RadioType = ALLARIA447DCA_GMRS_MODEL
+        RadioList(1).RadioType = ALLARIA147MA_RTYPE
         RadioList(1).ModelInfo = ALLARIA147MA_MODEL
         RadioList(1).Band = VHF_BAND
-        RadioList(1).MaxChan = EE_TurnOffToneDel
+        RadioList(1).MaxChan = 10
         RadioList(1).ProcType = KL27
         RadioList(1).Compand = NoCompand
         RadioList(1).MemMapId = JBSPBSV3701
@@ -821,10 +818,10 @@ Module Globals
         RadioList(2).fwrev = PBS147M_FWREV
         RadioList(2).DropDownPos = PBS147M_DDPOS
         RadioList(2).ID_Num = PBS147M_I
-        RadioList(2).RadioType = ALLARIA447DCA_GMRS_MODEL
+        RadioList(2).RadioType = PBS147M_RTYPE
         RadioList(2).ModelInfo = PBS147M_MODEL
         RadioList(2).Band = VHF_BAND
-        RadioList(2).MaxChan = EE_TurnOffToneDel
+        RadioList(2).MaxChan = 10
         RadioList(2).ProcType = KL27
         RadioList(2).Compand = NoCompand
         RadioList(2).MemMapId = JBSPBSV3701
@@ -849,10 +846,10 @@ Module Globals
         RadioList(3).fwrev = NRB147DM_FWREV
         RadioList(3).DropDownPos = NRB147DM_DDPOS
         RadioList(3).ID_Num = NRB147DM_I
-        RadioList(3).RadioType = ALLARIA447DCA_GMRS_MODEL
+        RadioList(3).RadioType = NRB147DM_RTYPE
         RadioList(3).ModelInfo = NRB147DM_MODEL
         RadioList(3).Band = VHF_BAND
-        RadioList(3).MaxChan = EE_TurnOffToneDel
+        RadioList(3).MaxChan = 10
         RadioList(3).ProcType = KL27
         RadioList(3).Compand = NoCompand
         RadioList(3).MemMapId = JBSPBSV3701
@@ -878,10 +875,10 @@ Module Globals
         RadioList(4).fwrev = R147M_FWREV
         RadioList(4).DropDownPos = R147M_DDPOS
         RadioList(4).ID_Num = R147M_I
-        RadioList(4).RadioType = ALLARIA447DCA_GMRS_MODEL
+        RadioList(4).RadioType = R147M_RTYPE
         RadioList(4).ModelInfo = R147M_MODEL
         RadioList(4).Band = VHF_BAND
-        RadioList(4).MaxChan = EE_TurnOffToneDel
+        RadioList(4).MaxChan = 10
         RadioList(4).ProcType = KL27
         RadioList(4).Compand = NoCompand
         RadioList(4).MemMapId = JBSPBSV3701

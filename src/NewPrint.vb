@@ -454,7 +454,7 @@ Module NewPrint
                 PBox.AppendText(t + vbCr + vbLf)
                 ' Codes above 51 are DQC codes and get an extra polarity line. Lower codes have no
                 ' polarity.
-                If data.RxSCC > 51 Then
+                If data.RxSCC > LAST_CTCSS_QC_CODE Then
                     s = IIf(data.QCDecodePol, "INVERT", "NORMAL")
                     ' Space(32) places the polarity line under the value column.
                     PBox.AppendText(Space(32) + "DQC DECODE POLARITY: " + Space(22 - Len("DQC DECODE POLARITY: ")) + s & vbCrLf)
@@ -465,7 +465,7 @@ Module NewPrint
                     s = Space(2) + "TX: " + freqToStr(data.TxFreq) + Space(32 - Len(Space(2) + "TX: " + freqToStr(data.TxFreq)))
                     t = s + QC_DQC_Table(CInt(data.TxSCC))
                     PBox.AppendText(t + vbCr + vbLf)
-                    If data.TxSCC > 51 Then
+                    If data.TxSCC > LAST_CTCSS_QC_CODE Then
                         s = IIf(data.QCEncodePol, "INVERT", "NORMAL")
                         PBox.AppendText(Space(32) + "DQC ENCODE POLARITY: " + Space(22 - Len("DQC ENCODE POLARITY: ")) + s & vbCrLf)
                     End If

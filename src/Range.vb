@@ -59,7 +59,7 @@ Module Range
         ' If every typed character was rejected, the field is left empty and unchecked.
         If okChars = "" Then Exit Sub
         'if this is a phone or text field, just exit subroutine here
-        If thisFieldType = 3 Or thisFieldType = 4 Then Exit Sub
+        If thisFieldType = PHONE_FIELD Or thisFieldType = TEXT_FIELD Then Exit Sub
 
         ' Entries shorter than the min's text are not compared yet. For example, with a min of
         ' "100" a lone "5" passes, so a value still being typed is not rejected.

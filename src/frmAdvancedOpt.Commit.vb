@@ -32,7 +32,7 @@ Partial Friend Class frmAdvancedOpt
         If frmConvChnl.Encode = True Then
             ' 3 is Selcall, 2 is DTMF and 1 is two-tone. R_Series has no two-tone encode.
             If R_Series = False Then
-                If CurrentMode = 3 Then
+                If CurrentMode = ADV_SELCALL Then
 
                     If rtbEncodeUnitCode.Text = "" Then
                         msgtext = "Selcall Unit code must be entered. "
@@ -66,7 +66,7 @@ Partial Friend Class frmAdvancedOpt
                             Temp_RadioData.EncodeInfo(SP).DTMFSellData(i - 1) = CType(hex2num(Mid$(rtbEncodeUnitCode.Text, i, 1)), Byte)
                         Next
                     End If
-                ElseIf CurrentMode = 2 Then
+                ElseIf CurrentMode = ADV_DTMF Then
                     ' If the box still has focus, its Leave handler runs first so that a code
                     ' still being typed is processed before it is read.
                     If rtbEncodeUnitCode.Focused = True Then rtb_Leave(rtbEncodeUnitCode, New EventArgs)
@@ -95,7 +95,7 @@ Partial Friend Class frmAdvancedOpt
                             Temp_RadioData.EncodeInfo(SP).DTMFSellData(i - 1) = CType(InStr("0123456789ABCD*#", Mid$(rtbEncodeUnitCode.Text, i, 1)) - 1, Byte)
                         Next
                     End If
-                ElseIf CurrentMode = 1 Then
+                ElseIf CurrentMode = ADV_2TONE Then
                     ' Encoding
                     Temp_RadioData.EncodeInfo(SP).TwoToneTable = CType(cmbIDCode2.SelectedIndex, Byte)
 
@@ -187,7 +187,7 @@ Partial Friend Class frmAdvancedOpt
             Temp_RadioData.DecodeInfo(SP).AllCall = CType(IIf(chkAllCall.CheckState <> 0, True, False), Boolean)
             Temp_RadioData.DecodeInfo(SP).SQ_Chan_Sel = CType(IIf(chkSQ_Chan_Sel.CheckState <> 0, True, False), Boolean)
             Temp_RadioData.DecodeInfo(SP).AutoReset = CType(IIf(chkAutoReset.CheckState <> 0, True, False), Boolean)
-            If CurrentMode = 3 Then
+            If CurrentMode = ADV_SELCALL Then
                 If rtbDecodeUnitCode.Focused = True Then rtb_Leave(rtbDecodeUnitCode, New EventArgs)
                 ' DisRemindRing is only updated when fwrev is at least 37.13. Below that it keeps
                 ' its previous value.
@@ -276,7 +276,7 @@ Partial Friend Class frmAdvancedOpt
                         Next
                     End If
                 End If
-            ElseIf CurrentMode = 2 Then
+            ElseIf CurrentMode = ADV_DTMF Then
                 If fwrev < 37.13 Then
                 Else
                     DisRemindRing = CBool(chkDisableRingToneEnable.CheckState)
@@ -363,7 +363,7 @@ Partial Friend Class frmAdvancedOpt
                         Next
                     End If
                 End If
-            ElseIf CurrentMode = 1 Then ' Tones
+            ElseIf CurrentMode = ADV_2TONE Then ' Tones
                 ' SelectedIndex is -1 when nothing is selected, and the conversion to Byte then
                 ' throws. A table must be selected before saving.
                 Temp_RadioData.DecodeInfo(SP).DecodeTableNumber = CType(cmb2ToneDecodeTable.SelectedIndex, Byte)

@@ -48,7 +48,7 @@ Partial Friend Class frmAdvancedOpt
             Dim TempTest As Boolean = (Name = "rtbEncodeUnitCode") Or (Name = "rtbDecodeUnitCode") Or (Name = "rtbGrpCall") Or (Name = "rtbAllCall")
             If TempTest Then
                 e.KeyChar = UCase(e.KeyChar)
-                If CurrentMode = 2 Then
+                If CurrentMode = ADV_DTMF Then
                     If InStr("0123456789ABCD*#", e.KeyChar) = 0 Then
                         e.Handled = True
                     End If

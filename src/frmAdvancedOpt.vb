@@ -49,7 +49,7 @@ Partial Friend Class frmAdvancedOpt
         If chkAllCall.CheckState Then
             ' Modes 3 and 2 (ID/SQ) use only the single all-call box. The tone and duration fields
             ' stay as they are.
-            If (CurrentMode = 3) Or (CurrentMode = 2) Then 'ID/SQ
+            If (CurrentMode = ADV_SELCALL) Or (CurrentMode = ADV_DTMF) Then 'ID/SQ
                 rtbAllCall.Enabled = True
             Else
                 lblDecodeAllCallTone1.Enabled = True
@@ -81,7 +81,7 @@ Partial Friend Class frmAdvancedOpt
             Else 'Group Call is enabled
                 lblDecodeAllCallTone3.Enabled = True
                 ' In ID/SQ modes the shared duration stays disabled even with Group Call on.
-                If (CurrentMode <> 3) And (CurrentMode <> 2) Then 'SQ/ID
+                If (CurrentMode <> ADV_SELCALL) And (CurrentMode <> ADV_DTMF) Then 'SQ/ID
                     rtbDecodeAllCallDur.Enabled = True
                     rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).DurationAll)
                     lblDecodeAllCallTone4.Enabled = True
@@ -96,7 +96,7 @@ Partial Friend Class frmAdvancedOpt
 
     Private Sub chkGroupCall_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkGroupCall.Click
         If chkGroupCall.CheckState Then
-            If (CurrentMode = 3) Or (CurrentMode = 2) Then  'ID/SQ
+            If (CurrentMode = ADV_SELCALL) Or (CurrentMode = ADV_DTMF) Then  'ID/SQ
                 rtbGrpCall.Enabled = True
             Else
                 rtbDecodeAllCallDur.Enabled = True

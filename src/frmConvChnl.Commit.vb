@@ -11,7 +11,7 @@ Partial Friend Class frmConvChnl
 
         ' Decode polarity is only offered for codes above 51 and when no table is picked. In every
         ' other case it is forced off, so no &H40 bit is saved.
-        If cmbRxScc.SelectedIndex > 51 Then
+        If cmbRxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
             If cmbRxFrqTable.SelectedIndex <> 0 Then
                 chkQCDecodePol.CheckState = CheckState.Unchecked
                 chkQCDecodePol.Enabled = False
@@ -34,7 +34,7 @@ Partial Friend Class frmConvChnl
             cmbRxFrqTable.SelectedIndex = 0
         End If
 
-        If cmbTxScc.SelectedIndex > 51 Then
+        If cmbTxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
             If cmbRxFrqTable.SelectedIndex <> 0 Then
                 chkQCEncodePol.CheckState = CheckState.Unchecked
                 chkQCEncodePol.Enabled = False
@@ -98,7 +98,7 @@ Partial Friend Class frmConvChnl
         ' get rx channel sub code bytes
         '*******************************
         tempdata = cmbRxScc.SelectedIndex
-        If tempdata > 51 Then
+        If tempdata > LAST_CTCSS_QC_CODE Then
             ' Combo indices above 51 are converted by DQCCodeFromIndex and split into high and low
             ' bytes. Indices 0 to 51 are stored as the BCD of the index itself, for example 37
             ' gives &H37, with byte 4 zero.
@@ -118,7 +118,7 @@ Partial Friend Class frmConvChnl
         ' get tx sub code bytes
         '*******************************
         tempdata = cmbTxScc.SelectedIndex
-        If tempdata > 51 Then
+        If tempdata > LAST_CTCSS_QC_CODE Then
             tempdata = DQCCodeFromIndex(CShort(tempdata))
             Temp_RadioData.ChanStruct(SP, 6) = CByte(Fix(tempdata / 256) And Byte.MaxValue)
             Temp_RadioData.ChanStruct(SP, 7) = CByte(tempdata And Byte.MaxValue)
@@ -181,7 +181,7 @@ EndError:
         ' get rx sub code bytes
         '*******************************
         tempdata = cmbRxScc.SelectedIndex
-        If tempdata > 51 Then
+        If tempdata > LAST_CTCSS_QC_CODE Then
             tempdata = DQCCodeFromIndex(CShort(tempdata))
             RadioData.ChanStruct(SP, 4) = CByte(Fix(tempdata / 256) And Byte.MaxValue)
             RadioData.ChanStruct(SP, 5) = CByte(tempdata And Byte.MaxValue)
@@ -196,7 +196,7 @@ EndError:
         ' get tx sub code bytes
         '*******************************
         tempdata = cmbTxScc.SelectedIndex
-        If tempdata > 51 Then
+        If tempdata > LAST_CTCSS_QC_CODE Then
             tempdata = DQCCodeFromIndex(CShort(tempdata))
             RadioData.ChanStruct(SP, 6) = CByte(Fix(tempdata / 256) And Byte.MaxValue)
             RadioData.ChanStruct(SP, 7) = CByte(tempdata And Byte.MaxValue)

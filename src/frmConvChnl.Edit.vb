@@ -125,13 +125,13 @@ Partial Friend Class frmConvChnl
             End If
 
             ' The polarity options are enabled only for signalling indices above 51.
-            If cmbRxScc.SelectedIndex > 51 Then
+            If cmbRxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
                 chkQCDecodePol.Enabled = True
             Else
                 chkQCDecodePol.Enabled = False
             End If
 
-            If cmbTxScc.SelectedIndex > 51 Then
+            If cmbTxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
                 chkQCEncodePol.Enabled = True
             Else : chkQCEncodePol.Enabled = False
             End If

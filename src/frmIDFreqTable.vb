@@ -139,7 +139,7 @@ Partial Friend Class frmIDFreqTable
         rtbIDCode_9.Text = CStr(Temp_RadioData.IDCodeTable.IDCODE(9) / 10)
         rtbIDCode_9.SelectionAlignment = HorizontalAlignment.Center
 
-        rtbIDCode_A.Text = CStr(Temp_RadioData.IDCodeTable.IDCODE(10) / 10)
+        rtbIDCode_A.Text = CStr(Temp_RadioData.IDCodeTable.IDCODE(SelCallConstant) / 10)
         rtbIDCode_A.SelectionAlignment = HorizontalAlignment.Center
         rtbIDCode_B.Text = CStr(Temp_RadioData.IDCodeTable.IDCODE(11) / 10)
         rtbIDCode_B.SelectionAlignment = HorizontalAlignment.Center

@@ -292,7 +292,7 @@ Partial Public Class frmMain
         ModelByte = CType(Val(Hex(RADIO_TYPE And &H7F)), Byte)
 
         Select Case ModelByte
-            Case 37
+            Case ALLARIA_PBS_37
                 ReadRadio()
             Case 6, 7, 9, 14, 15, 16, 18, 19, 29, 31   'K163, L151 (FW 9.7-), L142, K150, R171, R169, R151, L150, L143, R161, R162, R163
                 Dim Resp As Integer

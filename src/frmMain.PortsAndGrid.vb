@@ -10,7 +10,7 @@ Partial Public Class frmMain
         Dim bMP_OK As Boolean = True
 
         ' Assign the Model properties to variables for ease of use
-        VHFmodel = VB.IIf(RadioList(SearchResult).Band = 1, True, False)
+        VHFmodel = VB.IIf(RadioList(SearchResult).Band = VHF_BAND, True, False)
         BaseStation = RadioList(SearchResult).Base
         CallBox = RadioList(SearchResult).CallBox
         RadioType = RadioList(SearchResult).RadioType
@@ -234,7 +234,7 @@ Partial Public Class frmMain
         If (m.Msg = WM_DEVICECHANGE) Then
             Select Case m.WParam
                 ' wParam 7 is DBT_DEVNODES_CHANGED, sent when a device is added or removed.
-                Case &H7
+                Case WM_DEVICECHANGE_WPPARAMS.DBT_DEVNODES_CHANGED
                     Try
                         ' Skipped while FindPorts3 is scanning WMI, so its own port changes do not
                         ' trigger a rescan.
