@@ -9,9 +9,6 @@ Imports VB = Microsoft.VisualBasic
 Friend Class frmConvScan
 	Inherits System.Windows.Forms.Form
 
-    Dim SP As Short
-	Dim SelectStr(2) As String
-
     Public Function EditConvScanData(ByRef Default_Renamed As Boolean) As Boolean
 
 		Dim ChOk As Short

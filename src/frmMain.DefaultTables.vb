@@ -9,8 +9,6 @@ Imports Microsoft.VisualBasic.Strings
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 
-	Private f As Byte
-
     Public Sub Init_Freq_Table_NB2()
         Dim i As Integer
         ' ReDim without Preserve builds new 123-slot arrays (indexes 0 to 122), so every run
