@@ -17,7 +17,6 @@ Module NewPrint
     Const HRS As String = " hrs."
     Public CHtextwidth As Integer
     Dim g As Integer
-    Dim PrintChan As Short      ' the channel PrintChnl last decoded, whose paging types PrintAnalogFreq prints
     Public Print_data As t_ConvChnl
 
     ''' <summary>
@@ -476,7 +475,7 @@ Module NewPrint
             If data.DecodeInfo <> "" Then
                 ' The decode type tests use the same bit order as PrintChnl, with &H30 first
                 ' because it contains &H20 and &H10.
-                If (RadioData.ChanStruct(PrintChan, 4) And &H30) = &H30 Then
+                If (RadioData.ChanStruct(Index, 4) And &H30) = &H30 Then
                     s = Space(2) + "SELCALL UNIT DECODE:" + Space(32 - Len(Space(2) + "SELCALL UNIT DECODE:")) + data.DecodeInfo
                     PBox.AppendText(s + vbCr + vbLf)
                     If data.DecodeAllCall <> "" Then
@@ -487,7 +486,7 @@ Module NewPrint
                         s = Space(2) + "SELCALL GROUP CALL DECODE:" + Space(32 - Len(Space(2) + "SELCALL GROUP CALL DECODE:")) + data.DecodeGroupCall
                         PBox.AppendText(s + vbCr + vbLf)
                     End If
-                ElseIf (RadioData.ChanStruct(PrintChan, 4) And &H20) = &H20 Then
+                ElseIf (RadioData.ChanStruct(Index, 4) And &H20) = &H20 Then
                     s = Space(2) + "DTMF UNIT DECODE:" + Space(32 - Len(Space(2) + "DTMF UNIT DECODE:")) + data.DecodeInfo
                     PBox.AppendText(s + vbCr + vbLf)
                     If data.DecodeAllCall <> "" Then
@@ -498,7 +497,7 @@ Module NewPrint
                         s = Space(2) + "DTMF GROUP CALL DECODE:" + Space(32 - Len(Space(2) + "DTMF GROUP CALL DECODE:")) + data.DecodeGroupCall
                         PBox.AppendText(s + vbCr + vbLf)
                     End If
-                ElseIf (RadioData.ChanStruct(PrintChan, 4) And &H10) = &H10 Then
+                ElseIf (RadioData.ChanStruct(Index, 4) And &H10) = &H10 Then
                     s = Space(2) + "2-TONE DECODE:" + Space(32 - Len(Space(2) + "2-TONE DECODE:")) + data.DecodeInfo
                     PBox.AppendText(s + vbCr + vbLf)
                     If data.DecodeAllCall <> "" Then
@@ -530,13 +529,13 @@ Module NewPrint
             End If
             If data.EncodeInfo <> "" Then
                 ' Encode types are tested in the same order as decode, and for the same reason.
-                If (RadioData.ChanStruct(PrintChan, 6) And &H30) = &H30 Then
+                If (RadioData.ChanStruct(Index, 6) And &H30) = &H30 Then
                     s = Space(2) + "SELCALL UNIT ENCODE:" + Space(32 - Len(Space(2) + "SELCALL UNIT ENCODE:")) + data.EncodeInfo
                     PBox.AppendText(s + vbCr + vbLf)
-                ElseIf (RadioData.ChanStruct(PrintChan, 6) And &H20) = &H20 Then
+                ElseIf (RadioData.ChanStruct(Index, 6) And &H20) = &H20 Then
                     s = Space(2) + "DTMF UNIT ENCODE:" + Space(32 - Len(Space(2) + "DTMF UNIT ENCODE:")) + data.EncodeInfo
                     PBox.AppendText(s + vbCr + vbLf)
-                ElseIf (RadioData.ChanStruct(PrintChan, 6) And &H10) = &H10 Then
+                ElseIf (RadioData.ChanStruct(Index, 6) And &H10) = &H10 Then
                     s = Space(2) + "2-TONE ENCODE:" + Space(32 - Len(Space(2) + "2-TONE ENCODE:")) + data.EncodeInfo
                     PBox.AppendText(s + vbCr + vbLf)
                 End If
@@ -579,7 +578,8 @@ Module NewPrint
         ' A fresh instance for every channel, so no decode or encode strings carry over from the
         ' previous channel. The returned value is this module field.
         Print_data = New t_ConvChnl
-        PrintChan = Chan
+        ' PrintAnalogFreq reads this channel's paging types at Globals.Index.
+        Index = Chan
 
         Dim i As Integer
         Dim chVal As Byte
